@@ -1,5 +1,5 @@
 #pragma warning disable
-namespace MicroStationDGN
+namespace Bentley.Interop.MicroStationDGN
 {
 
     /// <summary>

@@ -1,6 +1,6 @@
 #pragma warning disable 1591
 
-namespace MicroStationDGN
+namespace Bentley.Interop.MicroStationDGN
 {
     /// <summary>
     /// The GUID binds this interface to the COM type; changing it breaks the cast from runtime

@@ -1,4 +1,4 @@
-namespace MicroStationDGN {
+namespace Bentley.Interop.MicroStationDGN {
     using System;
     using System.Runtime.CompilerServices;
     using System.Runtime.InteropServices;
@@ -450,7 +450,7 @@ namespace MicroStationDGN {
         [DispId(1610744001)]
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
         [return: MarshalAs(UnmanagedType.Interface)]
-        ElementEnumerator GetRelatedElements([In] bool Locked, [In] MsdMemberTraverseType TraverseType = MsdMemberTraverseType.msdMemberTraverseCopy, [In, Optional, DefaultParameterValue(true)] bool NewTraversal);
+        ElementEnumerator GetRelatedElements([In] bool Locked, [In] MsdMemberTraverseType TraverseType = MsdMemberTraverseType.msdMemberTraverseCopy, [In] bool NewTraversal = true);
         
         /// <summary>
         /// Width and Height give the output size, and the background is left out unless

@@ -1,4 +1,4 @@
-namespace MicroStationDGN
+namespace Bentley.Interop.MicroStationDGN
 {
     using System.Runtime.InteropServices;
     using System.Runtime.CompilerServices;

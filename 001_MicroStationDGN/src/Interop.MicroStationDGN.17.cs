@@ -2,7 +2,7 @@ using System;
 using System.Runtime.CompilerServices;
 using System.Runtime.InteropServices;
 
-namespace MicroStationDGN
+namespace Bentley.Interop.MicroStationDGN
 {
     /// <summary>
     /// COM import of a dispatch-capable interface; every member is implemented by the host through

@@ -1,4 +1,4 @@
-namespace MicroStationDGN {
+namespace Bentley.Interop.MicroStationDGN {
     /// <summary>
     /// A creatable coclass that exposes its members through the _DataBlock interface only, since
     /// ClassInterfaceType.None generates no managed class interface.

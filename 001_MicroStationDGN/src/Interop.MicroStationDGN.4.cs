@@ -1,7 +1,7 @@
 using System;
 using System.Runtime.InteropServices;
 
-namespace MicroStationDGN
+namespace Bentley.Interop.MicroStationDGN
 {
 	/// <summary>
 	/// The GUID attribute sets the type's COM identity for interop. The member values are passed

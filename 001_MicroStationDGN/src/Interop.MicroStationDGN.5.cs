@@ -1,7 +1,7 @@
  [assembly: System.Runtime.InteropServices.ImportedFromTypeLib("MicroStationDGN")]
  [assembly: System.Runtime.InteropServices.GuidAttribute("DBACB652-DCC0-4CDD-9471-16632E8E4512")]
 
-namespace MicroStationDGN
+namespace Bentley.Interop.MicroStationDGN
 {
 	/// <summary>
 	/// The CoClass attribute lets code write "new SavedViewDefinition()" even though this is an
@@ -15,51 +15,12 @@ namespace MicroStationDGN
 	public interface SavedViewDefinition : _SavedViewDefinition
 	{
 	}
-	/// <summary>
-	/// The members of a ComImport interface are bound by slot order, not by name. Adding, removing
-	/// or reordering a member here shifts every later slot, and calls then reach the wrong native
-	/// method.
-	/// </summary>
-	[System.Runtime.InteropServices.ComImport()]
-	[System.Runtime.InteropServices.Guid("1DAE6C64-9B93-423C-9B43-959FD445C43F")]
-	[System.Runtime.InteropServices.TypeLibType((System.Int16)4416)]
-	public interface _SavedViewDefinition
-	{
-		/// <summary>
-		/// pVal is passed by reference with both In and Out, so the native side receives the
-		/// caller's variable and may write into it. Size travels by value only.
-		/// </summary>
-		[System.Runtime.InteropServices.DispId(1610743808)]
-		[System.Runtime.InteropServices.TypeLibFunc((System.Int16)64)]
-		[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-		void _GetElementData([System.Runtime.InteropServices.In] [System.Runtime.InteropServices.Out] ref System.Int32 pVal, [System.Runtime.InteropServices.In] System.Int32 Size);
-	}
 	[System.Runtime.InteropServices.CoClass(typeof(SavedViewEnumeratorClass))]
 	[System.Runtime.InteropServices.Guid("ED3E88D0-43ED-11D5-A93A-00508B4D8FED")]
 	[System.Runtime.InteropServices.TypeLibType((System.Int16)18)]
 	[System.Runtime.InteropServices.ComImport()]
 	public interface SavedViewEnumerator : _SavedViewEnumerator
 	{
-	}
-	[System.Runtime.InteropServices.ComImport()]
-	[System.Runtime.InteropServices.Guid("3B13B26D-5150-4981-89E2-ED1E59DE9A28")]
-	[System.Runtime.InteropServices.TypeLibType((System.Int16)4416)]
-	public interface _SavedViewEnumerator
-	{
-		/// <summary>
-		/// Under COM interop the bool return is marshaled as a VARIANT_BOOL by default.
-		/// </summary>
-		[System.Runtime.InteropServices.DispId(1610743809)]
-		[System.Runtime.InteropServices.TypeLibFunc((System.Int16)65)]
-		[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-		System.Boolean MoveNext();
-		/// <summary>
-		/// Reset keeps its own slot after MoveNext, so the two members must not be reordered.
-		/// </summary>
-		[System.Runtime.InteropServices.DispId(1610743810)]
-		[System.Runtime.InteropServices.TypeLibFunc((System.Int16)65)]
-		[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-		void Reset();
 	}
 	[System.Runtime.InteropServices.CoClass(typeof(StandardsCheckerControllerClass))]
 	[System.Runtime.InteropServices.Guid("FC7B7B5E-1BA2-4829-96CB-A15A238A2AF7")]
@@ -264,16 +225,6 @@ namespace MicroStationDGN
 	public interface TagSet : _TagSet
 	{
 	}
-	[System.Runtime.InteropServices.ComImport()]
-	[System.Runtime.InteropServices.Guid("5af5f184-ba75-11d5-b109-00104b2afa16")]
-	[System.Runtime.InteropServices.TypeLibType((System.Int16)4416)]
-	public interface _TagSet
-	{
-		[System.Runtime.InteropServices.DispId(1610743808)]
-		[System.Runtime.InteropServices.TypeLibFunc((System.Int16)65)]
-		[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-		void _GetTagSetData([System.Runtime.InteropServices.In()] [System.Runtime.InteropServices.Out()] ref System.Int32 pVal, [System.Runtime.InteropServices.In()] System.Int32 Size);
-	}
 	/// <summary>
 	/// Enumerable in the same way as TagDefinitions. "new" maps to TagSetsClass.
 	/// </summary>
@@ -283,38 +234,6 @@ namespace MicroStationDGN
 	[System.Runtime.InteropServices.ComImport()]
 	public interface TagSets : _TagSets, System.Collections.IEnumerable
 	{
-	}
-	[System.Runtime.InteropServices.ComImport()]
-	[System.Runtime.InteropServices.Guid("5af5f185-ba75-11d5-b109-00104b2afa16")]
-	[System.Runtime.InteropServices.TypeLibType((System.Int16)4416)]
-	public interface _TagSets
-	{
-		/// <summary>
-		/// Same enumeration pattern as the tag definitions collection, so foreach over a TagSets
-		/// object yields its members through the custom marshaler.
-		/// </summary>
-		[System.Runtime.InteropServices.DispId(-4)]
-		[System.Runtime.InteropServices.TypeLibFunc((System.Int16)1088)]
-		[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-		[return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.CustomMarshaler, MarshalType = "System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=1.0.3300.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
-		System.Collections.IEnumerator GetEnumerator();
-		/// <summary>
-		/// Name crosses as a BSTR, and the new set comes back as a TagSet interface.
-		/// </summary>
-		[System.Runtime.InteropServices.DispId(1610743811)]
-		[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-		[return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)]
-		TagSet Add([System.Runtime.InteropServices.In()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.BStr)] System.String Name);
-		/// <summary>
-		/// Accepts a number or a name, carried in a VARIANT, like the tag definitions Remove.
-		/// </summary>
-		[System.Runtime.InteropServices.DispId(1610743812)]
-		[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-		void Remove([System.Runtime.InteropServices.In()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Struct)] object IndexOrName);
-		[System.Runtime.InteropServices.DispId(1610743813)]
-		[System.Runtime.InteropServices.TypeLibFunc((System.Int16)64)]
-		[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-		void Refresh();
 	}
 	/// <summary>
 	/// Sequential layout with Pack 8 must match the native structure, so the field order X, Y, Z is

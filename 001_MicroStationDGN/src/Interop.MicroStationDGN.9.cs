@@ -1,6 +1,6 @@
 #pragma warning disable CS1591
 
-namespace MicroStationDGN {
+namespace Bentley.Interop.MicroStationDGN {
     /// <summary>
     /// COM import of the dual interface behind B-spline surface elements. The runtime lays out the
     /// vtable from the order of the members here, so adding, removing or reordering members makes

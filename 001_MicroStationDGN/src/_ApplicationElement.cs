@@ -1,4 +1,4 @@
-namespace MicroStationDGN {
+namespace Bentley.Interop.MicroStationDGN {
     
     
     /// <summary>

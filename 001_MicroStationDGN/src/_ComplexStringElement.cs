@@ -1,7 +1,7 @@
 using System;
 using System.Runtime.InteropServices;
 
-namespace MicroStationDGN
+namespace Bentley.Interop.MicroStationDGN
 {
     /// <summary>
     /// Member order and DispIds must match the type library's vtable; reordering or inserting

@@ -3,7 +3,7 @@ using System.Runtime.CompilerServices;
 using System.Runtime.InteropServices;
 #pragma warning disable 1591
 
-namespace MicroStationDGN
+namespace Bentley.Interop.MicroStationDGN
 {
     /// <summary>
     /// COM interface for an ellipse element, bound by the GUID. Each member's slot is fixed by its

@@ -3,7 +3,7 @@ using System.Runtime.CompilerServices;
 using System;
 
 
-namespace MicroStationDGN
+namespace Bentley.Interop.MicroStationDGN
 {
 	/// <summary>
 	/// COM interop view of a line element; members are dispatched by DispId, so each DispId and the

@@ -3,7 +3,7 @@ using System.Runtime.CompilerServices;
 using System;
 
 
-namespace MicroStationDGN
+namespace Bentley.Interop.MicroStationDGN
 {
 	/// <summary>
 	/// COM interop view of a single line style; DispIds and the Guid must match the type library.

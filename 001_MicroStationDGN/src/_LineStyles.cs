@@ -4,7 +4,7 @@ using System;
 using System.Collections;
 
 
-namespace MicroStationDGN
+namespace Bentley.Interop.MicroStationDGN
 {
 	/// <summary>
 	/// Collection of line styles; it derives from IEnumerable so foreach works over the COM

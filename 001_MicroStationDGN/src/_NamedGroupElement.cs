@@ -1,4 +1,4 @@
-namespace MicroStationDGN {
+namespace Bentley.Interop.MicroStationDGN {
     /// <summary>
     /// COM interop declaration for a dual interface; the runtime binds calls to the native object
     /// through the GUID and the vtable order below, so members must not be reordered, inserted or

@@ -2,7 +2,7 @@ using System;
 using System.Runtime.CompilerServices;
 using System.Runtime.InteropServices;
 
-namespace MicroStationDGN
+namespace Bentley.Interop.MicroStationDGN
 {
     /// <summary>
     /// COM enumerator over saved views; TypeLibType 4816 marks it for dispatch binding as well as

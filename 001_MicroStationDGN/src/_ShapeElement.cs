@@ -1,4 +1,4 @@
-namespace MicroStationDGN
+namespace Bentley.Interop.MicroStationDGN
 {
     /// <summary>
     /// Interface definition for _ShapeElement

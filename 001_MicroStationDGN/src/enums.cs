@@ -1,4 +1,4 @@
-namespace MicroStationDGN
+namespace Bentley.Interop.MicroStationDGN
 {
     using System;
     using System.Runtime.InteropServices;
