@@ -1,0 +1,92 @@
+Imports System.Diagnostics
+
+''' <summary>
+''' OK and Cancel end the program, so these run the built program under the same display and click it.
+''' </summary>
+Public Class GroupFileTests
+    Implements IDisposable
+
+    Private Const CfgDir As String = "C:/Program Files/Bentley/MicroStation/config/system"
+    Private ReadOnly work As String = Path.Combine(Path.GetTempPath(), "SelectGroup.Tests." & Guid.NewGuid().ToString("N"))
+
+    Private Shared Function Xdo(args As String) As String
+        Dim psi As New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using p = Process.Start(psi)
+            Dim output = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return output.Trim()
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Starts the program in the work folder, clicks each point of the main window in turn and
+    ''' returns the process.
+    ''' </summary>
+    Private Function RunAndClick(ParamArray points As Drawing.Point()) As Process
+        Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(Path.GetDirectoryName(GetType(GroupFileTests).Assembly.Location), "SelectGroup.exe") & """")
+        psi.UseShellExecute = False
+        psi.WorkingDirectory = work
+        psi.EnvironmentVariables("MONO_IOMAP") = "all"
+        Dim p = Process.Start(psi)
+        Dim win = Xdo("search --sync --onlyvisible --name ""^BRINODEX Select Group Environment$""").Split(ControlChars.Lf)(0)
+        For Each pt In points
+            Xdo("mousemove --window " & win & " " & pt.X & " " & pt.Y & " click 1")
+            Threading.Thread.Sleep(300)
+        Next
+        Return p
+    End Function
+
+    Private Shared ReadOnly Bridge As New Drawing.Point(40, 15)
+    Private Shared ReadOnly OK As New Drawing.Point(296, 20)
+    Private Shared ReadOnly Cancel As New Drawing.Point(296, 52)
+
+    Private Function CfgFile() As String
+        Return Path.Combine(work, CfgDir, "zzBRINODEX_1_WhichGroup.cfg")
+    End Function
+
+    Public Sub New()
+        Directory.CreateDirectory(Path.Combine(work, CfgDir))
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Directory.Delete(work, True)
+    End Sub
+
+    <Fact>
+    Public Sub OKWritesHeaderAndChosenGroup()
+        Dim p = RunAndClick(Bridge, OK)
+        Assert.True(p.WaitForExit(20000))
+        Dim lines = File.ReadAllLines(CfgFile())
+        Assert.Equal(13, lines.Length)
+        Assert.StartsWith("#  BRINODEX_1_WhichGroup.cfg was generated", lines(2))
+        Assert.Equal("BRINODEX_Group_Bridge=1", lines(12))
+    End Sub
+
+    <Fact>
+    Public Sub OKWithNoGroupWritesHeaderOnly()
+        File.WriteAllText(CfgFile(), "BRINODEX_Group_Bridge=1")
+        Dim p = RunAndClick(OK)
+        Assert.True(p.WaitForExit(20000))
+        Dim lines = File.ReadAllLines(CfgFile())
+        Assert.Equal(12, lines.Length)
+        Assert.Equal("", lines(11))
+    End Sub
+
+    <Fact>
+    Public Sub CancelLeavesTheFile()
+        File.WriteAllText(CfgFile(), "earlier")
+        Dim p = RunAndClick(Bridge, Cancel)
+        Assert.True(p.WaitForExit(20000))
+        Assert.Equal("earlier", File.ReadAllText(CfgFile()))
+    End Sub
+
+    <Fact>
+    Public Sub OKWithoutTheFolderShowsAMessageAndEnds()
+        Directory.Delete(Path.Combine(work, CfgDir))
+        Dim p = RunAndClick(Bridge, OK)
+        Dim box = Xdo("search --sync --onlyvisible --name ""^SelectGroup$""").Split(ControlChars.Lf)(0)
+        Xdo("mousemove --window " & box & " 10 10 key Return")
+        Assert.True(p.WaitForExit(20000))
+    End Sub
+
+End Class
