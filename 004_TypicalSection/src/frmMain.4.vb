@@ -29,7 +29,7 @@ Partial Public Class frmMain
 
         ' The leading backslash is needed because StartupPath has no trailing separator.
         Dim StdsPath As String = "\CDOTMDL_V8i.ma"
-        Dim TypicalPath As String = System.Windows.Forms.Application.StartupPath & StdsPath
+        Dim TypicalPath As String = System.Windows.Forms.Application.StartupPath & StdsPath.Replace("\"c, IO.Path.DirectorySeparatorChar)
 
         ' If the MDL application file does not exist, show appropriate message to user
         If Not System.IO.File.Exists(TypicalPath) Then

@@ -344,7 +344,7 @@ Partial Public Class frmMain
 
         ' The help file is looked for next to the executable. The quotes keep the spaces in the
         ' path as one argument.
-        retVal = System.AppDomain.CurrentDomain.BaseDirectory + "TypicalSections_Help\BRINODEX Typical Section Program Help.pdf"
+        retVal = System.AppDomain.CurrentDomain.BaseDirectory + "TypicalSections_Help\BRINODEX Typical Section Program Help.pdf".Replace("\"c, IO.Path.DirectorySeparatorChar)
         Shell("explorer.exe """ + retVal + """", AppWinStyle.MinimizedFocus)
     End Sub
 

@@ -166,7 +166,7 @@ Partial Public Class frmMain
     Public Shared Sub Main()
         ' The My.Forms default instance is built on first access, which runs the constructor
         ' below. Run returns only when this form closes, so closing it ends the program.
-        Application.Run(My.Forms.frmMain)
+        System.Windows.Forms.Application.Run(My.Forms.frmMain)
     End Sub
     Public Sub New()
         MyBase.New()
