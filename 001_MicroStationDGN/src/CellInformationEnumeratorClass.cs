@@ -27,5 +27,6 @@ namespace Bentley.Interop.MicroStationDGN {
         [DispId(1610743809)]
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         public virtual extern void Reset();
+        public virtual extern CellInformation Current { [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] get; }
     }
 }

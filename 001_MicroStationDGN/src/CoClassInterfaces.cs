@@ -85,6 +85,7 @@ namespace Bentley.Interop.MicroStationDGN
     {
         new IEnumerator GetEnumerator();
         void Refresh();
+        View this[int Index] { get; }
     }
     /// <summary>
     /// The events of the Views collection (ComSourceInterfaces __ViewsEvents); none is used.
@@ -104,5 +105,9 @@ namespace Bentley.Interop.MicroStationDGN
     /// AddDatabaseLink) and the input that CadInputQueue.GetInput returns.
     /// </summary>
     public interface DatabaseLink { }
-    public interface CadInputMessage { }
+    public interface CadInputMessage
+    {
+        MsdCadInputType InputType { get; }
+        Point3d Point { get; }
+    }
 }

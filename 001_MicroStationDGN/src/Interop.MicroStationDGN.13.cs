@@ -179,5 +179,10 @@ namespace Bentley.Interop.MicroStationDGN
         [DispId(0x6002003f)]
         [MethodImpl(MethodImplOptions.InternalCall)]
         bool CustomPropertyExists([In, MarshalAs(UnmanagedType.BStr)] string Name);
+        _Levels Levels { get; }
+        LineStyles LineStyles { get; }
+        Views Views { get; }
+        TagSets TagSets { get; }
+        Level AddNewLevel(string LevelName);
     }
 }

@@ -484,6 +484,7 @@ namespace Bentley.Interop.MicroStationDGN {
         [DispId(0x6002003C)]
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         short DeleteUserAttributeData([In()] int AttributeID, [In()] short Index);
+        int ElementColor { get; set; }
     }
     
     [ComImport()]
@@ -512,5 +513,6 @@ namespace Bentley.Interop.MicroStationDGN {
         [DispId(0x60020007)]
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         void Rewrite();
+        Level this[object IndexOrName] { get; }
     }
 }

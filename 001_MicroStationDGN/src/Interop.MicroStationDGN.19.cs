@@ -364,5 +364,8 @@ namespace Bentley.Interop.MicroStationDGN {
         [System.Runtime.InteropServices.DispIdAttribute(1610744000)]
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         void GetTextTileSize(out double TileWidth, out double TileHeight);
+        int GraphicGroup { get; set; }
+        string Text { get; set; }
+        TextStyle TextStyle { get; }
     }
 }

@@ -178,6 +178,7 @@ namespace Bentley.Interop.MicroStationDGN {
         [System.Runtime.InteropServices.DispIdAttribute(1610743812)]
         [return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.SafeArray, SafeArraySubType=System.Runtime.InteropServices.VarEnum.VT_DISPATCH, SafeArrayUserDefinedSubType=typeof(MicroStationDGN._Element))]
         public virtual extern System.Array BuildArrayFromContents();
+        public virtual extern _Element Current { [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] get; }
     }
     
     /// <summary>
@@ -483,7 +484,7 @@ namespace Bentley.Interop.MicroStationDGN {
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.DispIdAttribute(1610743808)]
-        void BeginUndoRedo([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] MicroStationDGN._Element AfterUndoRedo, [System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] MicroStationDGN._Element BeforeUndoRedo, [System.Runtime.InteropServices.InAttribute()] MicroStationDGN.MsdChangeTrackAction Action, [System.Runtime.InteropServices.InAttribute()] bool IsUndo);
+        void BeginUndoRedo([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] MicroStationDGN.Element AfterUndoRedo, [System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] MicroStationDGN.Element BeforeUndoRedo, [System.Runtime.InteropServices.InAttribute()] MicroStationDGN.MsdChangeTrackAction Action, [System.Runtime.InteropServices.InAttribute()] bool IsUndo);
         
         /// <summary>
         ///   <para>Occurs after an undo or redo operation is complete.</para>
@@ -497,7 +498,7 @@ namespace Bentley.Interop.MicroStationDGN {
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.DispIdAttribute(1610743810)]
-        void ElementChanged([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] MicroStationDGN._Element AfterChange, [System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] MicroStationDGN._Element BeforeChange, [System.Runtime.InteropServices.InAttribute()] MicroStationDGN.MsdChangeTrackAction Action, [System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.OutAttribute()] ref bool CantBeUndone);
+        void ElementChanged([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] MicroStationDGN.Element AfterChange, [System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] MicroStationDGN.Element BeforeChange, [System.Runtime.InteropServices.InAttribute()] MicroStationDGN.MsdChangeTrackAction Action, [System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.OutAttribute()] ref bool CantBeUndone);
         
         /// <summary>
         ///   <para>Occurs when any undomark, saveas, or savechanges is done.</para>
@@ -505,6 +506,7 @@ namespace Bentley.Interop.MicroStationDGN {
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.DispIdAttribute(1610743811)]
         void Mark();
+        void Reset();
     }
     
     // convert v8 to v7 DGN interface

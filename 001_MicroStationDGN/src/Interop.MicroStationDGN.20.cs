@@ -200,6 +200,9 @@ namespace Bentley.Interop.MicroStationDGN
         void let_UnderlineLineStyle([In, MarshalAs(UnmanagedType.Interface)] LineStyle pVal);
         [MethodImpl(MethodImplOptions.InternalCall), DispId(0x60020059)]
         void Delete();
+        MsdTextJustification Justification { get; set; }
+        double Height { get; set; }
+        double Width { get; set; }
     }
 
     [ComImport, Guid("F6CFA9AE-1D84-426E-BBD7-A74A7A402DE2"), TypeLibType((short)0x10C0)]

@@ -393,6 +393,7 @@ namespace Bentley.Interop.MicroStationDGN
         [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         [DispId(1610743812)]
         public virtual extern void Refresh();
+        public virtual extern LineStyle this[object IndexOrName] { [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] get; }
     }
 
     /// <summary>

@@ -81,6 +81,7 @@ namespace Bentley.Interop.MicroStationDGN
 		msdChangeTrackActionAppData,
 		msdChangeTrackActionModelAdd,
 		msdChangeTrackActionModelDelete,
+		msdChangeTrackActionAddComplete,
 	}
 	
 	/// <summary>
@@ -127,6 +128,8 @@ namespace Bentley.Interop.MicroStationDGN
 		msdConversionModeNever,
 		msdConversionModeAlways,
 		msdConversionModePrompt,
+		msdConversionModeDefault,
+		msdConversionModeNormal,
 	}
 
 	/// <summary>

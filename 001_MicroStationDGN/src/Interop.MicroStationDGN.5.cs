@@ -217,6 +217,7 @@ namespace Bentley.Interop.MicroStationDGN
 		[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
 		[return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)]
 		TagDefinition Find([System.Runtime.InteropServices.In()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.BStr)] System.String NamePattern, [System.Runtime.InteropServices.Optional()] [System.Runtime.InteropServices.In()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] TagDefinition PreviouslyFoundTagDefinition);
+		TagDefinition this[object IndexOrName] { get; }
 	}
 	[System.Runtime.InteropServices.CoClass(typeof(TagSetClass))]
 	[System.Runtime.InteropServices.Guid("6827B375-D0D0-48A2-B1B1-89377C032700")]
@@ -663,6 +664,7 @@ namespace Bentley.Interop.MicroStationDGN
 		[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
 		[return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)]
 		public virtual extern TagDefinition Find([System.Runtime.InteropServices.In()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.BStr)] System.String NamePattern, [System.Runtime.InteropServices.Optional()] [System.Runtime.InteropServices.In()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] TagDefinition PreviouslyFoundTagDefinition);
+		public virtual extern TagDefinition this[object IndexOrName] { [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] get; }
 	}
 	/// <summary>
 	/// Backs TagSet.
@@ -676,6 +678,7 @@ namespace Bentley.Interop.MicroStationDGN
 		[System.Runtime.InteropServices.TypeLibFunc((System.Int16)65)]
 		[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
 		public virtual extern void _GetTagSetData([System.Runtime.InteropServices.In()] [System.Runtime.InteropServices.Out()] ref System.Int32 pVal, [System.Runtime.InteropServices.In()] System.Int32 Size);
+		public virtual extern TagDefinitions TagDefinitions { [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] get; }
 	}
 	/// <summary>
 	/// Backs TagSets, with the same enumeration contract as the interface.
@@ -701,5 +704,6 @@ namespace Bentley.Interop.MicroStationDGN
 		[System.Runtime.InteropServices.TypeLibFunc((System.Int16)64)]
 		[System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
 		public virtual extern void Refresh();
+		public virtual extern TagSet this[object IndexOrName] { [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] get; }
 	}
 }

@@ -19,6 +19,7 @@ namespace Bentley.Interop.MicroStationDGN {
         [System.Runtime.InteropServices.DispIdAttribute(1610743808)]
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         void _GetTagSetData([System.Runtime.InteropServices.In()][System.Runtime.InteropServices.Out()] ref int pVal, [System.Runtime.InteropServices.In()] int Size);
+        TagDefinitions TagDefinitions { get; }
     }
     
     /// <summary>
@@ -336,6 +337,8 @@ namespace Bentley.Interop.MicroStationDGN {
         [System.Runtime.InteropServices.DispIdAttribute(1610744006)]
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         void PartialDelete([System.Runtime.InteropServices.Out()][System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.Interface)] out _Element Partial1, [System.Runtime.InteropServices.Out()][System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.Interface)] out _Element Partial2, [System.Runtime.InteropServices.In()] ref Point3d Point1, [System.Runtime.InteropServices.In()] ref Point3d Point2, [System.Runtime.InteropServices.In()] ref Point3d Selector, [System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.Struct)] object ViewSpecifier);
+        Point3d Offset { get; }
+        object Value { get; set; }
     }
     
     /// <summary>
@@ -377,5 +380,6 @@ namespace Bentley.Interop.MicroStationDGN {
         [System.Runtime.InteropServices.TypeLibFuncAttribute(((short)(64)))]
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         void Refresh();
+        TagSet this[object IndexOrName] { get; }
     }
 }

@@ -195,6 +195,8 @@ namespace Bentley.Interop.MicroStationDGN {
         [System.Runtime.InteropServices.DispIdAttribute(((int)(1610743901)))]
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         void PropagateAnnotationScale();
+        bool IsActive { get; }
+        _ElementCache GraphicalElementCache { get; }
     }
     
     [System.Runtime.InteropServices.GuidAttribute("BEA0A0D6-ACF6-4965-8666-02DFC9E1911B")]

@@ -40,6 +40,7 @@ namespace Bentley.Interop.MicroStationDGN
         [DispId(1610743812)]
         [return: MarshalAs(UnmanagedType.SafeArray, SafeArraySubType=VarEnum.VT_DISPATCH, SafeArrayUserDefinedSubType=typeof(_Element))]
         System.Array BuildArrayFromContents();
+        _Element Current { get; }
     }
     
     /// <summary>
@@ -322,6 +323,17 @@ namespace Bentley.Interop.MicroStationDGN
         [DispId(1610743974)]
         void PartialDelete(
                     [MarshalAs(UnmanagedType.Interface)] out _Element Partial1, [MarshalAs(UnmanagedType.Interface)] out _Element Partial2, [In()] ref Point3d Point1, [In()] ref Point3d Point2, [In()] ref Point3d Selector, [MarshalAs(UnmanagedType.Struct)] object ViewSpecifier);
+        int GraphicGroup { get; set; }
+        LineStyle LineStyle { get; set; }
+        void let_Level(Level pVal);
+        long ID64 { get; }
+        bool IsGraphical { get; }
+        bool IsTextElement { get; }
+        bool IsTextNodeElement { get; }
+        bool IsTagElement { get; }
+        TextElement AsTextElement { get; }
+        CellElement AsCellElement { get; }
+        TagElement AddTag(TagDefinition TagDefinition);
     }
     
     /// <summary>

@@ -214,5 +214,7 @@ namespace Bentley.Interop.MicroStationDGN
         void MoveToMarkedElement([In] int Marker);
         [DispId(0x600200BB), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         int GetMarkerFromCurrentElement();
+        Point3d Origin { get; }
+        void SetLevelRelative(Level Level);
     }
 }

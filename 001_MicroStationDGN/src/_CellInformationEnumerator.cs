@@ -17,5 +17,6 @@ namespace Bentley.Interop.MicroStationDGN
         bool MoveNext();
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x60020001)]
         void Reset();
+        CellInformation Current { get; }
     }
 }

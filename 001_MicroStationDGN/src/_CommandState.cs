@@ -52,5 +52,7 @@ namespace Bentley.Interop.MicroStationDGN
         MicroStationDGN.Point3d LastDataPoint();
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x6002001E)]
         MicroStationDGN.Point3d GetHitPoint();
+        bool MessagesEnabled { get; set; }
+        bool ErrorMessagesEnabled { get; set; }
     }
 }

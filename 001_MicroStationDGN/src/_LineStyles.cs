@@ -36,5 +36,6 @@ namespace Bentley.Interop.MicroStationDGN
 		/// </summary>
 		[DispId(0x60020004), TypeLibFunc(TypeLibFuncFlags.FHidden), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
 		void Refresh();
+		LineStyle this[object IndexOrName] { get; }
 	}
 }

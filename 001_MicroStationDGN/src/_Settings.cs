@@ -45,20 +45,18 @@ namespace Bentley.Interop.MicroStationDGN
         void set_AreaPatternDelta([In] ref Point2d pVal);
 
         /// <summary>
-        /// Returned by value; changes take effect only through set_Scale.
+        /// Returned by value; changes take effect only through the setter. Its value is marked
+        /// In, so the caller's Point3d is sent but not updated.
         /// </summary>
         [DispId(1610743907)]
-        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
-        [SpecialName]
-        Point3d get_Scale();
-
-        /// <summary>
-        /// pVal is marked In, so the caller's Point3d is sent but not updated.
-        /// </summary>
-        [SpecialName]
-        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
-        [DispId(1610743907)]
-        void set_Scale([In] ref Point3d pVal);
+        Point3d Scale
+        {
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            get;
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
+            [param: In]
+            set;
+        }
 
         /// <summary>
         /// Write-only setter taking an interface; like let_LineStyle, it has no matching getter
@@ -68,5 +66,9 @@ namespace Bentley.Interop.MicroStationDGN
         [DispId(1610743823)]
         [SpecialName]
         void let_TextStyle([In] [MarshalAs(UnmanagedType.Interface)] TextStyle pVal);
+        double Angle { get; set; }
+        bool GraphicGroupLockEnabled { get; set; }
+        Level Level { get; set; }
+        int Color { get; set; }
     }
 }
