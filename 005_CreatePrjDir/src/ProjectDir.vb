@@ -9,12 +9,15 @@ Module ProjectDir
     Public Sub CreateProjectDirectory(ByRef sourceDir As String, _
             ByRef destDir As String, ByRef JPC As String, ByRef makePCFFile As Boolean)
 
-        Dim pcfDir As String = "C:\Program Files\Workspace-BRINODEX\Standards-Local\Projects"
+        Dim pcfDir As String = IO.Path.GetFullPath("C:\Program Files\Workspace-BRINODEX\Standards-Local\Projects")
         Dim pcfFile As String
         Dim projDir As String
-        Dim sheetDir As String = "C:\Program Files\Workspace-BRINODEX\Standards-Global\MicroStation\Sheet Borders"
-        Dim iniDir As String = "C:\Program Files\Workspace-BRINODEX\Standards-Global\InRoads\Preferences"
+        Dim sheetDir As String = IO.Path.GetFullPath("C:\Program Files\Workspace-BRINODEX\Standards-Global\MicroStation\Sheet Borders")
+        Dim iniDir As String = IO.Path.GetFullPath("C:\Program Files\Workspace-BRINODEX\Standards-Global\InRoads\Preferences")
         Dim myPCFStream As System.IO.StreamWriter
+
+        sourceDir = IO.Path.GetFullPath(sourceDir)
+        destDir = IO.Path.GetFullPath(destDir)
 
         If Not IO.Directory.Exists(sourceDir) Then
             MsgBox("Unable to find Project Directory Template:  " & sourceDir, MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical)
@@ -69,7 +72,7 @@ Module ProjectDir
             ' only missing files are added.
             If MsgBox(projDir & " already exists." & vbCrLf & vbCrLf & "Existing files will NOT be replaced, new files will be copied." & vbCrLf & "Do you want to continue?  ", _
              MsgBoxStyle.YesNo) = MsgBoxResult.No Then
-                gStsBar.Panels(1).Text = "Files not copied."
+                gStsBar.Text = "Files not copied."
                 Exit Sub
             End If
         End If

@@ -207,7 +207,7 @@ Partial Friend Class frmMain
                     Beep()
                 Else
                     nPos = InStr(1, UCase(txtJobNumber.Text), "M", CompareMethod.Binary)
-                    n = InStr(1, UCase(txtJobNumber.Text), "M", CompareMethod.Binary)
+                    n = InStr(1, UCase(txtJobNumber.SelectedText), "M", CompareMethod.Binary)
                     If (nPos > 0) And (n = 0) Then
                         KeyAscii = 0
                         Beep()
