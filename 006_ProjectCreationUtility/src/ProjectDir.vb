@@ -17,6 +17,7 @@ Module ProjectDir
         Dim response As MsgBoxResult
         Dim outputFile As System.IO.StreamWriter
 
+        destDir = IO.Path.GetFullPath(destDir)
         pcfPath = gRootPath & "\Projects"
         preferencePath = gRootPath & "\Standards\Civil-InRoads\Preferences"
         'Input Directory must exist.

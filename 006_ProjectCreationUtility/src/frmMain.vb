@@ -255,6 +255,8 @@ Partial Friend Class frmMain
         ' KeyAscii 0 marks a rejected key, and Handled keeps it out of the text box.
         If KeyAscii = 0 Then
             eventArgs.Handled = True
+        Else
+            eventArgs.KeyChar = Chr(KeyAscii)
         End If
     End Sub
 
