@@ -22,6 +22,7 @@ Public Class ctlStandard
     Private currUserFilter As RadioButton
 
     Private pID As String
+    Private loadPID As String
     Private currentParent As String
     Private tableName As String
     Private dialogName As String
@@ -113,6 +114,7 @@ Public Class ctlStandard
             myDS.Dispose()
             datDB.Dispose()
         End If
+        loadPID = pID
 
         'Shuffle objects based on Type combobox
         If dialogName = "Striping" Then
@@ -547,8 +549,8 @@ chkShowCells.CheckedChanged, chkShowAll.CheckedChanged, chkShowPatterns.CheckedC
                 custMenuID = currentParent
                 bAddSpacer = False
                 viewOnly = True
-            ElseIf Not (menuRow Is Nothing) AndAlso menuRow("Command").ToString = "" And _
-                   menuRow("Existing").ToString = "" And _
+            ElseIf Not (menuRow Is Nothing) AndAlso menuRow("Command").ToString = "" AndAlso _
+                   menuRow("Existing").ToString = "" AndAlso _
                    menuRow("Proposed").ToString = "" Then
                 myName = menuRow("Caption").ToString
                 custMenuID = menuRow("MenuID").ToString
@@ -623,14 +625,14 @@ chkShowCells.CheckedChanged, chkShowAll.CheckedChanged, chkShowPatterns.CheckedC
   Private Sub rbnStatus_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbnProposed.Click, rbnExisting.Click
     ' Save status in repository
     If rbnExisting.Checked Then
-      ' Existing is stored as "0" and Proposed as "1", under the menu name followed by "Status".
-      gConfig.set_GroupSetting(currentMenu & "Status", "0")
+      ' Existing is stored as "0" and Proposed as "1", under the menu path without "\" followed by "Status".
+      gConfig.GroupSetting(currentMenu.Replace("\", "") & "Status") = "0"
     Else
-      gConfig.set_GroupSetting(currentMenu & "Status", "1")
+      gConfig.GroupSetting(currentMenu.Replace("\", "") & "Status") = "1"
     End If
     ShowPickList(False)
-    ' pID goes back to 0, dropping any pick-list parent the button handler saved.
-    pID = "0"
+    ' pID goes back to the parent found in Load, dropping any pick-list parent the button handler saved.
+    pID = loadPID
         setupButtons()
         FillCommandList(True)
 
@@ -1462,8 +1464,9 @@ chkShowCells.CheckedChanged, chkShowAll.CheckedChanged, chkShowPatterns.CheckedC
     If chkUserFilter2.Checked Then Return "2"
     If chkuserFilter3.Checked Then Return "3"
     If chkUserFilter4.Checked Then Return "4"
-    ' Returns "5" whenever none of filters 1..4 is checked, including when All is checked.
-    Return "5"
+    If chkUserFilter5.Checked Then Return "5"
+    ' All gives "0", which no filter button has, so Load checks All again.
+    Return "0"
   End Function
 
   ''' <summary>

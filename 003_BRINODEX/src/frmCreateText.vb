@@ -279,7 +279,7 @@ Public Class frmCreateText
                 If InStr(cbo.Text, CStr(Chr(KeyAscii))) = 0 Then
                     blnCancel = True
                 Else
-                    If InStr(cbo.Text, CStr(Chr(KeyAscii))) <> 0 Then
+                    If InStr(cbo.SelectedText, CStr(Chr(KeyAscii))) <> 0 Then
                         blnCancel = True
                     End If
                 End If
