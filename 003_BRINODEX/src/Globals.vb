@@ -60,7 +60,7 @@ Module Globals
         picBox.Refresh()
 
         ' The image file is deleted at the end of every call, so each preview renders it again.
-        Dim cellPath As String = Application.StartupPath & cellName & ".emf"
+        Dim cellPath As String = Path.Combine(Application.StartupPath, cellName & ".emf")
         If Not File.Exists(cellPath) Then
             ustnInterface.CreateImageFile(picBox, cellName, cellPath, bOpenAs97)
         End If

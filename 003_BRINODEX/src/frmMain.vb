@@ -429,10 +429,10 @@ Friend Class frmMain
             ' The tree is 100 pixels shorter than the form, or 230 when the slot 1 preview is
             ' showing. Any exception just leaves the layout as it is.
             Me.TreeViewGroups.Height = Me.Height - 100
-            Globals.TranslateCoordinates(tLeft, tTop)
             If Globals.gPicLocation = 1 And bShowPicBox Then
                 Me.TreeViewGroups.Height = Me.Height - 230
             End If
+            Globals.TranslateCoordinates(tLeft, tTop)
             Globals.gPicBox.Left = tLeft
             Globals.gPicBox.Top = tTop
         Catch ex As Exception
@@ -840,8 +840,12 @@ Friend Class frmMain
                 typeStr = "9"
             ElseIf Globals.wfStandard.rbn10.Checked Then
                 typeStr = "10"
+            ElseIf Globals.wfStandard.rbn12.Checked Then
+                typeStr = "12"
+            ElseIf Globals.wfStandard.rbn13.Checked Then
+                typeStr = "13"
             Else
-                ' "11" means none of rbn1..rbn10 is checked. typeStr stays "" when no Standard
+                ' "11" means rbn11 or no button is checked. typeStr stays "" when no Standard
                 ' control has been created yet.
                 typeStr = "11"
             End If

@@ -44,6 +44,9 @@ ByVal lParam As Int32) As IntPtr
         'Handle the registered messages sent by MicroStation, then pass
         'every message on to the default handler.
 
+        ' Mono's user32 has no RegisterWindowMessageA: there no id can be registered, so no case
+        ' matches and every message goes on to the default handler.
+        Try
         Select Case m.Msg
             ' Each property registers its message on first use. Model property and annotation
             ' scale messages have no case, so they go only to the default handler.
@@ -65,6 +68,8 @@ ByVal lParam As Int32) As IntPtr
                 gMain.Close()
                 End
         End Select
+        Catch ex As EntryPointNotFoundException
+        End Try
         MyBase.WndProc(m)
 
     End Sub

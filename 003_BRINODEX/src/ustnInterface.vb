@@ -33,6 +33,15 @@ Module ustnInterface
         actAngle = uStnApp.ActiveSettings.Angle
 
     End Sub
+    Public Sub SetScale(ByVal actScale As Double)
+        If Not isCADStillRunning() Then Exit Sub
+        If Not uStnApp.ActiveModelReference.IsActive Then Exit Sub
+        Dim scaleFactors As Bentley.Interop.MicroStationDGN.Point3d
+        scaleFactors.X = actScale
+        scaleFactors.Y = actScale
+        scaleFactors.Z = actScale
+        uStnApp.ActiveSettings.Scale = scaleFactors
+    End Sub
     Public Sub SetAngle(ByVal actAngle As Double)
         If Not isCADStillRunning() Then Exit Sub
         If Not uStnApp.ActiveModelReference.IsActive Then Exit Sub
