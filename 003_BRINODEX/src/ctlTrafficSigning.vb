@@ -546,13 +546,18 @@ Public Class ctlTrafficSigning
 
                 exitFlag = False
                 ' Virtual-key 2 is the right mouse button. This waits until GetAsyncKeyState
-                ' reports it, then pauses 500 ms before the next structure point.
+                ' reports it, then pauses 500 ms before the next structure point. Where user32 has
+                ' no GetAsyncKeyState (Mono), it waits for MicroStation's reset instead.
                 Do While (exitFlag = False)
 
                     '/* check for escape key */
-                    If GetAsyncKeyState(2) <> 0 Then
-                        exitFlag = True
-                    End If
+                    Try
+                        If GetAsyncKeyState(2) <> 0 Then
+                            exitFlag = True
+                        End If
+                    Catch ex As EntryPointNotFoundException
+                        exitFlag = uStnApp.CadInputQueue.GetInput(Bentley.Interop.MicroStationDGN.MsdCadInputType.msdCadInputTypeReset).InputType = Bentley.Interop.MicroStationDGN.MsdCadInputType.msdCadInputTypeReset
+                    End Try
 
                 Loop '/* exitFlag = False */
                 System.Threading.Thread.Sleep(500)
@@ -641,6 +646,8 @@ Public Class ctlTrafficSigning
     Private Sub chkSigns_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCSUP.CheckedChanged, chkFHWA.CheckedChanged
         Dim rdo As RadioButton
 
+        ' The designer's chkFHWA.Checked = True lands here before Load has read the saved states.
+        If Not IsHandleCreated Then Exit Sub
         ' The checkbox states are stored as "True" or "False".
         gConfig.TrafficSignFHWA = chkFHWA.Checked.ToString
         gConfig.TrafficSignCSUP = chkCSUP.Checked.ToString
