@@ -646,12 +646,6 @@ Public Class ctlTrafficSigning
     Private Sub chkSigns_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCSUP.CheckedChanged, chkFHWA.CheckedChanged
         Dim rdo As RadioButton
 
-        ' The designer's chkFHWA.Checked = True lands here before Load has read the saved states.
-        If Not IsHandleCreated Then Exit Sub
-        ' The checkbox states are stored as "True" or "False".
-        gConfig.TrafficSignFHWA = chkFHWA.Checked.ToString
-        gConfig.TrafficSignCSUP = chkCSUP.Checked.ToString
-
         '/* Refresh the treeview based on the which radio button is checked */
         If rbn1.Checked Then
             rdo = rbn1
@@ -670,6 +664,10 @@ Public Class ctlTrafficSigning
         Else
             Exit Sub
         End If
+        ' The checkbox states are stored as "True" or "False", once a category is checked: the
+        ' designer's and Load's own settings of the boxes come before that and must not overwrite them.
+        gConfig.TrafficSignFHWA = chkFHWA.Checked.ToString
+        gConfig.TrafficSignCSUP = chkCSUP.Checked.ToString
 
         ' The checked category's handler is reused to rebuild the tree under the new filter.
         rbn_CheckedChanged(rdo, Nothing) '/* Call the check change event for the specific radio button */
