@@ -429,10 +429,10 @@ Friend Class frmMain
             ' The tree is 100 pixels shorter than the form, or 230 when the slot 1 preview is
             ' showing. Any exception just leaves the layout as it is.
             Me.TreeViewGroups.Height = Me.Height - 100
+            Globals.TranslateCoordinates(tLeft, tTop)
             If Globals.gPicLocation = 1 And bShowPicBox Then
                 Me.TreeViewGroups.Height = Me.Height - 230
             End If
-            Globals.TranslateCoordinates(tLeft, tTop)
             Globals.gPicBox.Left = tLeft
             Globals.gPicBox.Top = tTop
         Catch ex As Exception
@@ -808,7 +808,9 @@ Friend Class frmMain
 
         ' Nothing is saved on the very first selection, because there is no previous node whose
         ' state could be stored.
-        If Me.TreeViewGroups.SelectedNode Is Nothing Then Exit Sub
+        ' Mono keeps a cleared tree's last node as SelectedNode: a node no longer in the tree counts
+        ' as no selection.
+        If Me.TreeViewGroups.SelectedNode Is Nothing OrElse Me.TreeViewGroups.SelectedNode.TreeView Is Nothing Then Exit Sub
 
         ' A form height of 50 or less is never written, so the previously stored size is kept.
         If Me.Height > 50 Then
@@ -1028,7 +1030,7 @@ Friend Class frmMain
     Public Sub ExitMenu()
         Dim tStr As String
 
-        If Not Me.TreeViewGroups.SelectedNode Is Nothing Then
+        If Not Me.TreeViewGroups.SelectedNode Is Nothing AndAlso Not Me.TreeViewGroups.SelectedNode.TreeView Is Nothing Then
             ' An empty string is stored when nothing is selected.
             Globals.gConfig.TreeviewPathSelection = Me.TreeViewGroups.SelectedNode.FullPath
         Else
