@@ -6,9 +6,10 @@ Imports System.Xml
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' The MicroStation process the menu looks for: a process named ustation, started with the
-''' stand-in's script unless one runs already, and ended again only if started here (a class
-''' fixture, so it runs only while its class's tests run).
+''' The MicroStation process the menu looks for: a process named ustation (a copy of sleep, as
+''' stubs/ustation.sh makes it), started unless one runs already and ended again only if started
+''' here. It is a child of the test process, so it is reaped when ended; a class fixture, so it runs
+''' only while its class's tests run.
 ''' </summary>
 Public Class Ustation
     Implements IDisposable
@@ -16,19 +17,19 @@ Public Class Ustation
     Private started As Process
 
     Public Sub New()
-        Dim running As Boolean = Process.GetProcessesByName("ustation").Length > 0
-        Dim psi As New ProcessStartInfo("sh", """" & Path.Combine(MenuRun.Root, "stubs", "ustation.sh") & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        Using p As Process = Process.Start(psi)
-            Dim pid As Integer = CInt(p.StandardOutput.ReadToEnd().Trim())
-            p.WaitForExit()
-            If Not running Then started = Process.GetProcessById(pid)
-        End Using
+        If Process.GetProcessesByName("ustation").Length = 0 Then
+            Dim dir As String = Path.Combine(Path.GetTempPath(), "ustn-" & Guid.NewGuid().ToString("N"))
+            Directory.CreateDirectory(dir)
+            File.Copy("/bin/sleep", Path.Combine(dir, "ustation"))
+            started = Process.Start(Path.Combine(dir, "ustation"), "infinity")
+        End If
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If started IsNot Nothing Then
             started.Kill()
             started.WaitForExit()
+            Directory.Delete(Path.GetDirectoryName(started.StartInfo.FileName), True)
         End If
     End Sub
 End Class
