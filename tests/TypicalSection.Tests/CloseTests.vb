@@ -1,0 +1,31 @@
+Imports System.Diagnostics
+
+''' <summary>
+''' Close ends the process with End, so this runs the built program under the same display and clicks it.
+''' </summary>
+Public Class CloseTests
+    Implements IClassFixture(Of Host)
+
+    Private Shared Function Xdo(ByVal args As String) As String
+        Dim psi As New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using p = Process.Start(psi)
+            Dim output = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return output.Trim()
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub CloseEndsTheProgram()
+        Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(Path.GetDirectoryName(GetType(CloseTests).Assembly.Location), "TypicalSection.exe") & """")
+        psi.UseShellExecute = False
+        psi.RedirectStandardOutput = True
+        Using p = Process.Start(psi)
+            Dim win = Xdo("search --sync --onlyvisible --name ""^BRINODEX Create Typical Sections$""").Split(ControlChars.Lf)(0)
+            Xdo("mousemove --window " & win & " 691 466 click 1")
+            Assert.True(p.WaitForExit(20000))
+            Assert.Contains("ustn command: lock association on", p.StandardOutput.ReadToEnd())
+        End Using
+    End Sub
+
+End Class
