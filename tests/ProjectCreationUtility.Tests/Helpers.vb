@@ -1,4 +1,3 @@
-Imports System.Diagnostics
 Imports System.Reflection
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
@@ -21,54 +20,6 @@ Module Helpers
         File.WriteAllText(ConfigFile, "<AppConfig>" & If(rootPath Is Nothing, "", $"<add key=""RootPath"" value=""{rootPath}"" />") & "</AppConfig>")
         Directory.CreateDirectory(Path.GetFullPath(Preferences))
         Return root
-    End Function
-
-    ''' <summary>Writes each file (folders joined by "/") under dir, holding its own name.</summary>
-    Sub Put(dir As String, ParamArray names() As String)
-        For Each n In names
-            Dim p = Path.Combine(Path.GetFullPath(dir), n)
-            Directory.CreateDirectory(Path.GetDirectoryName(p))
-            File.WriteAllText(p, n)
-        Next
-    End Sub
-
-    ''' <summary>Runs the action, answering each message box it shows with the button; returns their captions.</summary>
-    Function Answering(button As String, action As Action) As List(Of String)
-        Dim captions As New List(Of String)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each f In Application.OpenForms.Cast(Of Form)().ToArray()
-                                   If f.GetType().Name = "MessageBoxForm" Then
-                                       captions.Add(f.Text)
-                                       f.Controls.OfType(Of Button)().First(Function(b) b.Text = button).PerformClick()
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        action()
-        t.Dispose()
-        Return captions
-    End Function
-
-    ''' <summary>Runs xdotool with the commands while this thread handles its window messages.</summary>
-    Sub Xdo(commands As String)
-        Using p = Process.Start(New ProcessStartInfo("xdotool", commands) With {.UseShellExecute = False})
-            Do Until p.HasExited
-                Application.DoEvents()
-                Threading.Thread.Sleep(20)
-            Loop
-        End Using
-        For i = 1 To 25
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Next
-    End Sub
-
-    ''' <summary>Hands one key to the job number box's KeyPress handler; returns the key it lets through, or "".</summary>
-    Function Press(f As frmMain, key As Char) As String
-        Dim e As New KeyPressEventArgs(key)
-        GetType(frmMain).GetMethod("txtJobNumber_KeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f.txtJobNumber, e})
-        Return If(e.Handled, "", e.KeyChar.ToString())
     End Function
 
     Function RecentTemplates(f As frmMain) As cRecentFiles
