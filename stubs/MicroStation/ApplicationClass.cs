@@ -76,8 +76,8 @@ namespace Bentley.Interop.MicroStationDGN
 
         public CellInformationEnumerator GetCellInformationEnumerator(bool IncludeShared, bool IncludeFromLibrary)
         {
-            CellEnum e = Make<CellEnum>(typeof(CellInformationEnumerator));
-            e.Cells = (CellLibrary ?? new List<string[]>()).Select(c => (CellInformation)new CellInfo { Name = c[0] }).ToList();
+            Enumr e = Make<Enumr>(typeof(CellInformationEnumerator));
+            e.Items = (CellLibrary ?? new List<string[]>()).Select(c => (object)new CellInfo { Name = c[0] }).ToList();
             return e as CellInformationEnumerator;
         }
 

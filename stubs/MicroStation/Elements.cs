@@ -128,22 +128,14 @@ namespace MicroStationStandIn
         public string Text;
     }
 
+    /// <summary>Enumerates sub-elements or cells; Wrap casts Current to the type the interface names.</summary>
     public class Enumr : Part
     {
         public List<object> Items;
         int i = -1;
         public bool MoveNext() => ++i < Items.Count;
         public void Reset() => i = -1;
-        public _Element Current => Items[i] as _Element;
-    }
-
-    public class CellEnum : Part
-    {
-        public List<CellInformation> Cells;
-        int i = -1;
-        public bool MoveNext() => ++i < Cells.Count;
-        public void Reset() => i = -1;
-        public CellInformation Current => Cells[i];
+        public object Current => Items[i];
     }
 
     public class CellInfo : CellInformation
