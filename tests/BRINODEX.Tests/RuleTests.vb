@@ -99,6 +99,7 @@ Public Class RedlineTests
             Dim rdl As String = Path.Combine(run.Work, "BentleyRdl")
             File.Copy("/bin/sleep", rdl)
             Using redline As Process = Process.Start(rdl, "600")
+                Do While Process.GetProcessesByName("BentleyRdl").Length = 0 : Threading.Thread.Sleep(20) : Loop
                 Try
                     run.Start("BRINODEX Menu \(Redline\)")
                     ' Drafting, Traffic ITS, Survey: the third is Survey, group 4.

@@ -35,6 +35,8 @@ Module FormHelpers
 
     ''' <summary>Runs xdotool with the commands while this thread handles its window messages.</summary>
     Sub Xdo(commands As String)
+        ' The forms other tests closed leave the display only when this process next talks to it.
+        Application.DoEvents()
         Using p = Process.Start(New ProcessStartInfo("xdotool", commands) With {.UseShellExecute = False})
             Do Until p.HasExited
                 Application.DoEvents()

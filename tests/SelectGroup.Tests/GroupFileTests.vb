@@ -11,6 +11,8 @@ Public Class GroupFileTests
 
     Private Shared Function Xdo(args As String) As String
         Dim psi As New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        ' The forms other tests closed leave the display only when this process next talks to it.
+        Application.DoEvents()
         Using p = Process.Start(psi)
             Dim output = p.StandardOutput.ReadToEnd()
             p.WaitForExit()

@@ -8,6 +8,8 @@ Public Class CloseTests
 
     Private Shared Function Xdo(ByVal args As String) As String
         Dim psi As New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        ' The forms other tests closed leave the display only when this process next talks to it.
+        System.Windows.Forms.Application.DoEvents()
         Using p = Process.Start(psi)
             Dim output = p.StandardOutput.ReadToEnd()
             p.WaitForExit()
@@ -21,8 +23,7 @@ Public Class CloseTests
         psi.UseShellExecute = False
         psi.RedirectStandardOutput = True
         Using p = Process.Start(psi)
-            Dim win = Xdo("search --sync --onlyvisible --name ""^BRINODEX Create Typical Sections$""").Split(ControlChars.Lf)(0)
-            Xdo("mousemove --window " & win & " 691 466 click 1")
+            Xdo("search --sync --onlyvisible --name ""^Close$"" mousemove --window %1 10 10 click 1")
             Assert.True(p.WaitForExit(20000))
             Assert.Contains("ustn command: lock association on", p.StandardOutput.ReadToEnd())
         End Using

@@ -22,6 +22,8 @@ Public Class Host
             Directory.CreateDirectory(dir)
             File.Copy("/bin/sleep", Path.Combine(dir, "ustation"))
             ustation = Process.Start(Path.Combine(dir, "ustation"), "600")
+            ' Until the copy has exec'd it still goes by the test runner's name.
+            Do While Process.GetProcessesByName("ustation").Length = 0 : Threading.Thread.Sleep(20) : Loop
         End If
         maFile = Path.Combine(System.Windows.Forms.Application.StartupPath, "CDOTMDL_V8i.ma")
         If File.Exists(maFile) Then
