@@ -6,37 +6,6 @@ Imports System.Xml
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' The MicroStation process the menu looks for: a process named ustation (a copy of sleep, as
-''' stubs/ustation.sh makes it), started unless one runs already and ended again only if started
-''' here. It is a child of the test process, so it is reaped when ended; a class fixture, so it runs
-''' only while its class's tests run.
-''' </summary>
-Public Class Ustation
-    Implements IDisposable
-
-    Private started As Process
-
-    Public Sub New()
-        If Process.GetProcessesByName("ustation").Length = 0 Then
-            Dim dir As String = Path.Combine(Path.GetTempPath(), "ustn-" & Guid.NewGuid().ToString("N"))
-            Directory.CreateDirectory(dir)
-            File.Copy("/bin/sleep", Path.Combine(dir, "ustation"))
-            started = Process.Start(Path.Combine(dir, "ustation"), "infinity")
-            ' Until the copy has exec'd it still goes by the test runner's name.
-            Do While Process.GetProcessesByName("ustation").Length = 0 : Threading.Thread.Sleep(20) : Loop
-        End If
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        If started IsNot Nothing Then
-            started.Kill()
-            started.WaitForExit()
-            Directory.Delete(Path.GetDirectoryName(started.StartInfo.FileName), True)
-        End If
-    End Sub
-End Class
-
-''' <summary>
 ''' Runs the built program from its output folder under the test's display, as the README starts it
 ''' (MONO_IOMAP=all, stubs/ on PATH), with its own settings folder; clicks its window with xdotool
 ''' and closes it as a window manager's close button does. Points are relative to the window, at
@@ -76,15 +45,6 @@ Public Class MenuRun
         SettingsFile = Path.Combine(Work, "cfg", Environment.UserName, "ObneVex.config.xml")
         Directory.CreateDirectory(Path.GetDirectoryName(SettingsFile))
     End Sub
-
-    Public Shared Function Xdo(ByVal args As String) As String
-        Dim psi As New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        Using p As Process = Process.Start(psi)
-            Dim result As String = p.StandardOutput.ReadToEnd()
-            p.WaitForExit()
-            Return result.Trim()
-        End Using
-    End Function
 
     ''' <summary>Starts the program and waits until its main window has loaded.</summary>
     Public Sub Start(ByVal title As String, ByVal ParamArray args() As String)

@@ -79,7 +79,7 @@ Public Class MainWindowTests
             run.Start(Title)
             run.Click(MenuRun.Help) : run.Click(MenuRun.Item(MenuRun.Help, 1))
             run.Click(MenuRun.Help) : run.Click(MenuRun.About)
-            Dim about As String = MenuRun.Xdo("search --sync --onlyvisible --name ""^About BRINODEX""")
+            Dim about As String = Xdo("search --sync --onlyvisible --name ""^About BRINODEX""")
             Dim mainAt() As String = run.Geometry(run.Window).Split(" "c)(0).Split(","c)
             Dim aboutAt() As String = run.Geometry(about).Split(" "c)(0).Split(","c)
             MenuRun.CloseWindow(about)
@@ -109,8 +109,8 @@ Public Class MainWindowTests
         Using run As New MenuRun
             run.Start(Title, "landscape")
             run.Click(New Drawing.Point(330, 475))
-            MenuRun.Xdo("windowmove " & run.Window & " 150 60")
-            MenuRun.Xdo("windowsize " & run.Window & " 640 660")
+            Xdo("windowmove " & run.Window & " 150 60")
+            Xdo("windowsize " & run.Window & " 640 660")
             Threading.Thread.Sleep(1000)
             run.Close()
             Assert.Equal("60, 150", run.Setting("dialogPos"))
@@ -133,7 +133,7 @@ Public Class MainWindowTests
     Public Sub TheMenuRunsWithItsHiddenMicroStationWindow()
         Using run As New MenuRun
             run.Start(Title)
-            Dim hidden As String = MenuRun.Xdo("search --name ""^OBNEVEXAPP$""")
+            Dim hidden As String = Xdo("search --name ""^OBNEVEXAPP$""")
             run.Close()
             Assert.NotEqual("", hidden)
         End Using

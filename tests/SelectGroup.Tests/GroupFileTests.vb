@@ -9,17 +9,6 @@ Public Class GroupFileTests
     Private Const CfgDir As String = "C:/Program Files/Bentley/MicroStation/config/system"
     Private ReadOnly work As String = Path.Combine(Path.GetTempPath(), "SelectGroup.Tests." & Guid.NewGuid().ToString("N"))
 
-    Private Shared Function Xdo(args As String) As String
-        Dim psi As New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        ' The forms other tests closed leave the display only when this process next talks to it.
-        Application.DoEvents()
-        Using p = Process.Start(psi)
-            Dim output = p.StandardOutput.ReadToEnd()
-            p.WaitForExit()
-            Return output.Trim()
-        End Using
-    End Function
-
     ''' <summary>
     ''' Starts the program in the work folder, clicks each point of the main window in turn and
     ''' returns the process.

@@ -6,17 +6,6 @@ Imports System.Diagnostics
 Public Class CloseTests
     Implements IClassFixture(Of Host)
 
-    Private Shared Function Xdo(ByVal args As String) As String
-        Dim psi As New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        ' The forms other tests closed leave the display only when this process next talks to it.
-        System.Windows.Forms.Application.DoEvents()
-        Using p = Process.Start(psi)
-            Dim output = p.StandardOutput.ReadToEnd()
-            p.WaitForExit()
-            Return output.Trim()
-        End Using
-    End Function
-
     <Fact>
     Public Sub CloseEndsTheProgram()
         Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(Path.GetDirectoryName(GetType(CloseTests).Assembly.Location), "TypicalSection.exe") & """")

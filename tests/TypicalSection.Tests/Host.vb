@@ -1,4 +1,3 @@
-Imports System.Diagnostics
 Imports System.Reflection
 Imports Bentley.Interop.MicroStationDGN
 
@@ -12,19 +11,11 @@ Public Class Host
     Implements IDisposable
 
     Public Const Levels As String = "DES_Finished-Grade;DES_Existing-Ground;DES_SURFACE_1;DES_SURFACE_2;DRAFT_Text-1;DRAFT_Text-3;DRAFT_MISC_3"
-    Private ustation As Process
+    Private ReadOnly ustation As New Ustation
     Private maFile As String
 
     Public Sub New()
         Environment.SetEnvironmentVariable("USTN_LEVELS", Levels)
-        If Process.GetProcessesByName("ustation").Length = 0 Then
-            Dim dir As String = Path.Combine(Path.GetTempPath(), "ustn-" & Guid.NewGuid().ToString("N"))
-            Directory.CreateDirectory(dir)
-            File.Copy("/bin/sleep", Path.Combine(dir, "ustation"))
-            ustation = Process.Start(Path.Combine(dir, "ustation"), "600")
-            ' Until the copy has exec'd it still goes by the test runner's name.
-            Do While Process.GetProcessesByName("ustation").Length = 0 : Threading.Thread.Sleep(20) : Loop
-        End If
         maFile = Path.Combine(System.Windows.Forms.Application.StartupPath, "CDOTMDL_V8i.ma")
         If File.Exists(maFile) Then
             maFile = Nothing
@@ -34,11 +25,7 @@ Public Class Host
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If ustation IsNot Nothing Then
-            ustation.Kill()
-            ustation.WaitForExit()
-            Directory.Delete(Path.GetDirectoryName(ustation.StartInfo.FileName), True)
-        End If
+        ustation.Dispose()
         If maFile IsNot Nothing Then File.Delete(maFile)
     End Sub
 
