@@ -99,7 +99,8 @@ Public Class RedlineTests
             Dim rdl As String = Path.Combine(run.Work, "BentleyRdl")
             File.Copy("/bin/sleep", rdl)
             Using redline As Process = Process.Start(rdl, "600")
-                Do While Process.GetProcessesByName("BentleyRdl").Length = 0 : Threading.Thread.Sleep(20) : Loop
+                Dim waited As Stopwatch = Stopwatch.StartNew()
+                Do While Process.GetProcessesByName("BentleyRdl").Length = 0 AndAlso waited.Elapsed.TotalSeconds < 20 : Threading.Thread.Sleep(20) : Loop
                 Try
                     run.Start("BRINODEX Menu \(Redline\)")
                     ' Drafting, Traffic ITS, Survey: the third is Survey, group 4.

@@ -18,7 +18,8 @@ Public Class Ustation
             File.Copy("/bin/sleep", Path.Combine(dir, "ustation"))
             started = Process.Start(Path.Combine(dir, "ustation"), "infinity")
             ' Until the copy has exec'd it still goes by the test runner's name.
-            Do While Process.GetProcessesByName("ustation").Length = 0 : Threading.Thread.Sleep(20) : Loop
+            Dim waited As Stopwatch = Stopwatch.StartNew()
+            Do While Process.GetProcessesByName("ustation").Length = 0 AndAlso waited.Elapsed.TotalSeconds < 20 : Threading.Thread.Sleep(20) : Loop
         End If
     End Sub
 

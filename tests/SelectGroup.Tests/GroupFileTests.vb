@@ -8,28 +8,23 @@ Public Class GroupFileTests
 
     Private Const CfgDir As String = "C:/Program Files/Bentley/MicroStation/config/system"
     Private ReadOnly work As String = Path.Combine(Path.GetTempPath(), "SelectGroup.Tests." & Guid.NewGuid().ToString("N"))
+    Private proc As Process
 
     ''' <summary>
-    ''' Starts the program in the work folder, clicks each point of the main window in turn and
-    ''' returns the process.
+    ''' Starts the program in the work folder, sends the keys to its window (Home chooses the first
+    ''' group, Down the next), clicks the button named and returns the process.
     ''' </summary>
-    Private Function RunAndClick(ParamArray points As Drawing.Point()) As Process
+    Private Function RunAndClick(ByVal keys As String, ByVal button As String) As Process
         Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(Path.GetDirectoryName(GetType(GroupFileTests).Assembly.Location), "SelectGroup.exe") & """")
         psi.UseShellExecute = False
         psi.WorkingDirectory = work
         psi.EnvironmentVariables("MONO_IOMAP") = "all"
-        Dim p = Process.Start(psi)
+        proc = Process.Start(psi)
         Dim win = Xdo("search --sync --onlyvisible --name ""^BRINODEX Select Group Environment$""").Split(ControlChars.Lf)(0)
-        For Each pt In points
-            Xdo("mousemove --window " & win & " " & pt.X & " " & pt.Y & " click 1")
-            Threading.Thread.Sleep(300)
-        Next
-        Return p
+        If keys <> "" Then Xdo("mousemove --window " & win & " 2 2 key " & keys)
+        Xdo("search --sync --onlyvisible --name ""^" & button & "$"" mousemove --window %1 10 10 click 1")
+        Return proc
     End Function
-
-    Private Shared ReadOnly Bridge As New Drawing.Point(40, 15)
-    Private Shared ReadOnly OK As New Drawing.Point(296, 20)
-    Private Shared ReadOnly Cancel As New Drawing.Point(296, 52)
 
     Private Function CfgFile() As String
         Return Path.Combine(work, CfgDir, "zzBRINODEX_1_WhichGroup.cfg")
@@ -40,12 +35,14 @@ Public Class GroupFileTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        ' A program a failed test left open would take the clicks of the next.
+        If proc IsNot Nothing AndAlso Not proc.HasExited Then proc.Kill()
         Directory.Delete(work, True)
     End Sub
 
     <Fact>
     Public Sub OKWritesHeaderAndChosenGroup()
-        Dim p = RunAndClick(Bridge, OK)
+        Dim p = RunAndClick("Home", "OK")
         Assert.True(p.WaitForExit(20000))
         Dim lines = File.ReadAllLines(CfgFile())
         Assert.Equal(13, lines.Length)
@@ -56,7 +53,7 @@ Public Class GroupFileTests
     <Fact>
     Public Sub OKWithNoGroupWritesHeaderOnly()
         File.WriteAllText(CfgFile(), "BRINODEX_Group_Bridge=1")
-        Dim p = RunAndClick(OK)
+        Dim p = RunAndClick("", "OK")
         Assert.True(p.WaitForExit(20000))
         Dim lines = File.ReadAllLines(CfgFile())
         Assert.Equal(12, lines.Length)
@@ -66,7 +63,7 @@ Public Class GroupFileTests
     <Fact>
     Public Sub CancelLeavesTheFile()
         File.WriteAllText(CfgFile(), "earlier")
-        Dim p = RunAndClick(Bridge, Cancel)
+        Dim p = RunAndClick("Home", "Cancel")
         Assert.True(p.WaitForExit(20000))
         Assert.Equal("earlier", File.ReadAllText(CfgFile()))
     End Sub
@@ -74,7 +71,7 @@ Public Class GroupFileTests
     <Fact>
     Public Sub OKWithoutTheFolderShowsAMessageAndEnds()
         Directory.Delete(Path.Combine(work, CfgDir))
-        Dim p = RunAndClick(Bridge, OK)
+        Dim p = RunAndClick("Home", "OK")
         Dim box = Xdo("search --sync --onlyvisible --name ""^SelectGroup$""").Split(ControlChars.Lf)(0)
         Xdo("mousemove --window " & box & " 10 10 key Return")
         Assert.True(p.WaitForExit(20000))

@@ -1,6 +1,6 @@
 Imports System.Diagnostics
 
-''' <summary>Runs xdotool under the test's display and returns what it printed.</summary>
+''' <summary>Runs xdotool under the test's display and returns what it printed; gives up after 30 seconds.</summary>
 Public Module Xdotool
 
     Public Function Xdo(ByVal args As String) As String
@@ -8,9 +8,11 @@ Public Module Xdotool
         ' The forms other tests closed leave the display only when this process next talks to it.
         System.Windows.Forms.Application.DoEvents()
         Using p = Process.Start(psi)
-            Dim output = p.StandardOutput.ReadToEnd()
-            p.WaitForExit()
-            Return output.Trim()
+            If Not p.WaitForExit(30000) Then
+                p.Kill()
+                Throw New TimeoutException("xdotool " & args)
+            End If
+            Return p.StandardOutput.ReadToEnd().Trim()
         End Using
     End Function
 
