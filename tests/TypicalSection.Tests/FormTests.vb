@@ -60,6 +60,7 @@ Public Class FormTests
             Assert.Contains("ustn add line level=DES_Finished-Grade points=(100,50) (78,49.12) (66,45.12)", output)
             Assert.Contains("text=""1.5 Inches Top Lift""", output)
             Assert.Contains("text=""12' LANE""", output)
+            Assert.Contains("ustn add cell level=DRAFT_MISC_3 cell=PGL at=(100,50)", output)
             Assert.Empty(m.Texts)
             Assert.Equal(FormWindowState.Normal, f.WindowState)
         End Using
