@@ -45,7 +45,9 @@ Module DBCommands
             ustnInterface.uStnApp.CadInputQueue.SendKeyin(symbology)
         End If
 
-        ' The command gets the given argument, else the user's string, else the listed cell.
+        ' The command gets the given argument, else the user's string, else the listed cell or the
+        ' row's own.
+        If cellName = "" Then cellName = menuRow("Cell").ToString.Trim
         If argument = "" Then argument = userText
         If argument = "" Then argument = cellName
         cmdString = menuRow("Command").ToString.Trim
@@ -54,7 +56,6 @@ Module DBCommands
             ustnInterface.uStnApp.CadInputQueue.SendKeyin(cmdString)
         End If
 
-        If cellName = "" Then cellName = menuRow("Cell").ToString.Trim
         caption = cellName
         myDS.Dispose()
         datDB.Dispose()

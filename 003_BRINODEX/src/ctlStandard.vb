@@ -263,8 +263,7 @@ Public Class ctlStandard
   End Sub
 
   ''' <summary>
-  ''' Hiding resets the top to 46 even when the type combo is shown. The button handler hides the
-  ''' pick list only when the type combo is not shown.
+  ''' Hiding puts the list back below the type combo (76) when that is shown, else at 46.
   ''' </summary>
   Private Sub ShowPickList(ByVal bShow As Boolean)
     ' Shift the command list up or down
@@ -275,8 +274,8 @@ Public Class ctlStandard
       lvwCommands.Top = 100
       lvwCommands.Height += delta
     Else
-      delta = lvwCommands.Top - 46
-      lvwCommands.Top = 46
+      delta = lvwCommands.Top - If(cTypeShown, 76, 46)
+      lvwCommands.Top = If(cTypeShown, 76, 46)
       lvwCommands.Height += delta
     End If
     lblPickList.Visible = bShow
@@ -1111,6 +1110,11 @@ chkShowCells.CheckedChanged, chkShowAll.CheckedChanged, chkShowPatterns.CheckedC
   Private Sub lvwCommands_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvwCommands.SelectedIndexChanged
     Dim CmdString As String
         Dim caption As String = ""
+
+        ' Only a saved user string can be renamed in place, so only its click may begin an edit:
+        ' Mono ends a cancelled one by handling the click's mouse-up inside its mouse-down.
+        lvwCommands.LabelEdit = lvwCommands.SelectedItems.Count > 0 AndAlso lvwCommands.SelectedItems(0).Tag.ToString.IndexOf("User String") >= 0 _
+            AndAlso lvwCommands.SelectedItems(0).Text <> "<New Text String>"
 
         'Send message to executeCommands to fill command list based on selected command,
         ' We always pass the existing state, as the placement commands are forced to use

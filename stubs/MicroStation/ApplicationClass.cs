@@ -7,7 +7,8 @@
 // from environment variables; USTN_LEVELS (names separated by ";") lists levels the design file
 // starts with besides "Default". Cell libraries are text files: one cell a line, its name and
 // then its text lines, separated by tabs; a library is looked for as named, then in the folders of
-// MS_CELL (separated by ";") and beside the program.
+// MS_CELL (separated by ";") and beside the program. A cell is placed from the attached library,
+// else from the libraries of MS_CELLLIST (files separated by ";", a name may hold wildcards).
 using System;
 using System.Collections.Generic;
 using System.Globalization;
@@ -70,9 +71,18 @@ namespace Bentley.Interop.MicroStationDGN
                 .Concat((Environment.GetEnvironmentVariable("MS_CELL") ?? "").Split(';').Where(d => d != "").Select(d => Path.Combine(d, name)))
                 .Concat(new[] { Path.Combine(AppDomain.CurrentDomain.BaseDirectory, name) }).FirstOrDefault(File.Exists);
             if (path == null) throw new FileNotFoundException("Cell library not found: " + CellLibraryName);
-            CellLibrary = File.ReadAllLines(path).Where(l => l.Trim() != "").Select(l => l.Split('\t')).ToList();
+            CellLibrary = Cells(path).ToList();
             Out.Line("attach cell library: " + path + " (" + CellLibrary.Count + " cells)");
         }
+
+        static IEnumerable<string[]> Cells(string library) =>
+            File.ReadAllLines(library).Where(l => l.Trim() != "").Select(l => l.Split('\t'));
+
+        static IEnumerable<string[]> CellListCells() =>
+            (Environment.GetEnvironmentVariable("MS_CELLLIST") ?? "").Split(';').Where(f => f.Trim() != "")
+                .Select(f => Path.GetFullPath(f.Trim()))
+                .SelectMany(f => Directory.Exists(Path.GetDirectoryName(f)) ? Directory.GetFiles(Path.GetDirectoryName(f), Path.GetFileName(f)) : new string[0])
+                .SelectMany(Cells);
 
         public CellInformationEnumerator GetCellInformationEnumerator(bool IncludeShared, bool IncludeFromLibrary)
         {
@@ -118,8 +128,8 @@ namespace Bentley.Interop.MicroStationDGN
 
         public CellElement CreateCellElement2(string CellName, ref Point3d Origin, ref Point3d Scale, bool TrueScale, ref Matrix3d Rotation)
         {
-            string[] cell = (CellLibrary ?? new List<string[]>()).FirstOrDefault(c => c[0].Equals(CellName, StringComparison.OrdinalIgnoreCase));
-            if (cell == null) throw new ArgumentException("Cell not found in the attached library: " + CellName);
+            string[] cell = (CellLibrary ?? new List<string[]>()).Concat(CellListCells()).FirstOrDefault(c => c[0].Equals(CellName, StringComparison.OrdinalIgnoreCase));
+            if (cell == null) throw new ArgumentException("Cell not found in the attached library or MS_CELLLIST: " + CellName);
             Elem e = New("cell", new[] { Origin }, typeof(CellElement));
             e.Cell = cell[0];
             e.Scale = Scale.X;

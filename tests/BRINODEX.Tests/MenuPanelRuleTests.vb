@@ -11,7 +11,7 @@ Public Class MenuPanelRuleTests
     <Theory>
     <InlineData("10", False, "", "ustn keyin: lv=CENTERLINE;co=3;lc=4;wt=1|ustn keyin: place line", "")>
     <InlineData("10", True, "", "ustn keyin: lv=EX_CENTERLINE;co=0;lc=4;wt=0|ustn keyin: place line", "")>
-    <InlineData("41", False, "", "ustn keyin: lv=PATTERN;co=3|ustn keyin: pattern area icon", "ASPHALT")>
+    <InlineData("41", False, "", "ustn keyin: lv=PATTERN;co=3|ustn keyin: pattern area icon ASPHALT", "ASPHALT")>
     <InlineData("212", True, "4', GUARDRAIL", "ustn keyin: lv=EX_TEXT;co=0;tx=0.07|ustn keyin: place text 4', GUARDRAIL", "")>
     <InlineData("CELLLIST,30,DR_NORTH-ARROW", False, "", "ustn keyin: lv=SYMBOL;co=3|ustn keyin: place cell DR_NORTH-ARROW", "DR_NORTH-ARROW")>
     Public Sub SendCommandsSendsTheSymbologyOfTheStatusThenTheCommand(ByVal id As String, ByVal isExisting As Boolean, ByVal userText As String, ByVal sent As String, ByVal preview As String)
@@ -72,6 +72,13 @@ Public Class MenuPanelRuleTests
             Assert.False(panel.rbn3.Visible)
             Assert.Equal("0", Globals.gConfig.GroupSetting("Traffic ITSITSStatus"))
             Assert.Equal("CCTV Pole", panel.lvwCommands.Items(0).Text)
+
+            ' Where a Type combo is shown, the list stays below it.
+            s.Host.Controls.Clear()
+            panel = s.ShowStandard("Traffic ITS\Striping")
+            panel.rbnExisting.PerformClick()
+            Assert.True(panel.cbxType.Visible)
+            Assert.InRange(panel.lvwCommands.Top, panel.cbxType.Bottom, Integer.MaxValue)
         End Using
     End Sub
 

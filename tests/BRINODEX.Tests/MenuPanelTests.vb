@@ -22,6 +22,7 @@ Public Class PanelSession
         ' The built database and cell libraries sit beside this assembly (not the runner's folder).
         Dim bin As String = Path.GetDirectoryName(GetType(PanelSession).Assembly.Location)
         Environment.SetEnvironmentVariable("MS_CELL", bin)
+        Environment.SetEnvironmentVariable("MS_CELLLIST", Path.Combine(bin, "*.cel"))
         Environment.SetEnvironmentVariable("USTN_LEVELS", "TRAF_SIGNING_Existing;TRAF_SIGNING_Proposed")
         Assert.True(ustnInterface.isBentleyProductRunning(False))
         ustnInterface.uStnApp = New Bentley.Interop.MicroStationDGN.Application
@@ -151,8 +152,8 @@ Public Class MenuPanelTests
             panel.rbn3.Checked = True
             s.Lines()
             Choose(panel, "Asphalt Pattern")
-            Assert.Equal({"ustn keyin: lv=PATTERN;co=3", "ustn keyin: pattern area icon"}, s.Lines())
-            ' The row's cell names the preview.
+            ' The row's cell goes with its command and names the preview.
+            Assert.Equal({"ustn keyin: lv=PATTERN;co=3", "ustn keyin: pattern area icon ASPHALT"}, s.Lines())
             Assert.Equal("ASPHALT", Globals.gCurrImage)
         End Using
     End Sub
@@ -194,6 +195,42 @@ Public Class MenuPanelTests
             PanelSession.Invoke(panel, "mnuTextDelete_Click", panel.mnuTextDelete, EventArgs.Empty)
             Assert.DoesNotContain("6', FENCE", Listed(panel))
             Assert.Empty(Globals.gConfig.UserStrings("DraftingText"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NewTextStringOpensAgainOnTheSelectedRowAfterACancel()
+        Using s As New PanelSession
+            Dim panel As ctlStandard = s.ShowStandard("Drafting")
+            panel.rbn4.Checked = True
+            Dim opened As New List(Of frmCreateText)
+            Dim failed As New List(Of Exception)
+            Dim noteFailure As Threading.ThreadExceptionEventHandler = Sub(sender, e) failed.Add(e.Exception)
+            AddHandler Application.ThreadException, noteFailure
+            Dim answer As New Timer With {.Interval = 200}
+            AddHandler answer.Tick,
+                Sub()
+                    Dim dlg As frmCreateText = Application.OpenForms.OfType(Of frmCreateText)().FirstOrDefault()
+                    If dlg Is Nothing OrElse opened.Contains(dlg) Then Return
+                    opened.Add(dlg)
+                    If opened.Count = 1 Then
+                        dlg.btnCancel.PerformClick()
+                    Else
+                        dlg.ComboBox1.Text = "4'"
+                        dlg.btnOK.PerformClick()
+                    End If
+                End Sub
+            answer.Start()
+            ' The user's two clicks: the row stays selected after the Cancel, so the second is on a selected row.
+            Dim row As Drawing.Rectangle = panel.lvwCommands.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = "<New Text String>").Bounds
+            Dim at As Drawing.Point = panel.lvwCommands.PointToScreen(New Drawing.Point(row.X + 20, row.Y + row.Height \ 2))
+            Xdo("mousemove " & at.X & " " & at.Y & " click 1 sleep 1 click 1 sleep 1")
+            answer.Dispose()
+            RemoveHandler Application.ThreadException, noteFailure
+            Assert.Empty(failed)
+            Assert.Equal(2, opened.Count)
+            Assert.Equal({"4'"}, Globals.gConfig.UserStrings("DraftingText").ToArray())
+            Assert.Equal("4'", panel.lvwCommands.SelectedItems(0).Text)
         End Using
     End Sub
 

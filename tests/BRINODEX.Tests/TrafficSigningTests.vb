@@ -83,6 +83,23 @@ Public Class TrafficSigningTests
     End Sub
 
     <Fact>
+    Public Sub SignsAreFoundThroughTheCellListAfterACellListPanelAttachedItsLibrary()
+        Using s As New PanelSession
+            Dim panel As ctlTrafficSigning = s.ShowSigning()
+            s.Host.Controls.Clear()
+            s.ShowStandard("Drafting")
+            Assert.Contains(s.Lines(), Function(l) l.StartsWith("ustn attach cell library: ") AndAlso l.EndsWith("DRAFT_Symbols.cel (5 cells)"))
+            s.Host.Controls.Clear()
+            s.Host.Controls.Add(panel)
+            panel.tvwSigns.SelectedNode = panel.tvwSigns.Nodes(3)
+            Console.SetIn(New StringReader("10 20" & vbLf & "10 25" & vbLf & "reset" & vbLf & "reset" & vbLf))
+            panel.btnApply.PerformClick()
+            Assert.Empty(s.Boxes)
+            Assert.Contains(s.Lines(), Function(l) l.StartsWith("ustn add cell level=TRAF_SIGNING_Proposed cell=R2-1 at=(10,25)"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub EditedSignTextIsKeptInTheSettingsFile()
         Using s As New PanelSession
             Dim structures(10) As String

@@ -33,27 +33,6 @@ Module FormHelpers
         Return captions
     End Function
 
-    ''' <summary>Runs xdotool with the commands while this thread handles its window messages; gives up after 30 seconds.</summary>
-    Sub Xdo(commands As String)
-        ' The forms other tests closed leave the display only when this process next talks to it.
-        Application.DoEvents()
-        Using p = Process.Start(New ProcessStartInfo("xdotool", commands) With {.UseShellExecute = False})
-            Dim waited = Stopwatch.StartNew()
-            Do Until p.HasExited
-                If waited.Elapsed.TotalSeconds > 30 Then
-                    p.Kill()
-                    Throw New TimeoutException("xdotool " & commands)
-                End If
-                Application.DoEvents()
-                Threading.Thread.Sleep(20)
-            Loop
-        End Using
-        For i = 1 To 25
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Next
-    End Sub
-
     ''' <summary>Hands one key to the job number box's KeyPress handler; returns the key it lets through, or "".</summary>
     Function Press(f As frmMain, key As Char) As String
         Dim e As New KeyPressEventArgs(key)
