@@ -32,6 +32,23 @@ Module FormHelpers
         Return captions
     End Function
 
+    ''' <summary>Runs the action and returns where the About box it opens stands, closing it.</summary>
+    Function AboutShownAt(action As Action) As Point
+        Dim shownAt As Point
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each o In Application.OpenForms.OfType(Of frmAbout)().ToArray()
+                                   shownAt = o.Location
+                                   t.Stop()
+                                   o.Close()
+                               Next
+                           End Sub
+        t.Start()
+        action()
+        t.Dispose()
+        Return shownAt
+    End Function
+
     ''' <summary>Hands one key to the job number box's KeyPress handler; returns the key it lets through, or "".</summary>
     Function Press(f As frmMain, key As Char) As String
         Dim e As New KeyPressEventArgs(key)

@@ -73,17 +73,7 @@ Public Class JobTests
         Using f As New frmMain
             f.Show()
             f.Location = New Point(100, 150)
-            Dim t As New Timer With {.Interval = 100}
-            AddHandler t.Tick, Sub()
-                                   For Each o In Application.OpenForms.OfType(Of frmAbout)().ToArray()
-                                       shownAt = o.Location
-                                       t.Stop()
-                                       o.Close()
-                                   Next
-                               End Sub
-            t.Start()
-            f.btnAbout.PerformClick()
-            t.Dispose()
+            shownAt = AboutShownAt(AddressOf f.btnAbout.PerformClick)
         End Using
         Assert.Equal(New Point(120, 170), shownAt)
     End Sub
