@@ -51,17 +51,17 @@ Public Class PanelSession
         panel.pickString = ""
         panel.myParent = Host
         Globals.wfStandard = panel
-        Globals.currControl = panel
-        panel.Dock = DockStyle.Fill
-        Host.Controls.Add(panel)
-        Host.Show()
-        Application.DoEvents()
-        Return panel
+        Return Shown(panel)
     End Function
 
     Public Function ShowSigning() As ctlTrafficSigning
         Dim panel As New ctlTrafficSigning
         Globals.wfTrafficSigning = panel
+        Return Shown(panel)
+    End Function
+
+    ''' <summary>Makes the panel the current one and shows it filling the host form.</summary>
+    Private Function Shown(Of T As UserControl)(ByVal panel As T) As T
         Globals.currControl = panel
         panel.Dock = DockStyle.Fill
         Host.Controls.Add(panel)
