@@ -331,6 +331,7 @@ namespace Bentley.Interop.MicroStationDGN
         bool IsTextElement { get; }
         bool IsTextNodeElement { get; }
         bool IsTagElement { get; }
+        bool IsCellElement { get; }
         TextElement AsTextElement { get; }
         CellElement AsCellElement { get; }
         TagElement AddTag(TagDefinition TagDefinition);

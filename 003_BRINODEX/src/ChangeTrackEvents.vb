@@ -35,6 +35,7 @@ Public Class ChangeTrackEvents
             If AfterChange.IsTagElement Then Exit Sub
             If Not AfterChange.IsGraphical Then Exit Sub
             If featureName = "ROTATE CELL NORTH" Then
+                If Not AfterChange.IsCellElement Then Exit Sub
                 oCell = AfterChange.AsCellElement
                 vAng = ustnInterface.viewAngle
                 ' Rotates about the cell's own origin. Rewrite stores the change and Redraw

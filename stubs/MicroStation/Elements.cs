@@ -55,6 +55,7 @@ namespace MicroStationStandIn
         public bool IsTextElement => Kind == "text";
         public bool IsTextNodeElement => false;
         public bool IsTagElement => false;
+        public bool IsCellElement => Kind == "cell";
         public TextElement AsTextElement => (TextElement)(object)this;
         public CellElement AsCellElement => (CellElement)(object)this;
         public Point3d Origin => Points[0];
