@@ -83,6 +83,8 @@ Module Globals
         ' The target is one pixel larger than the bitmap each way, so the drawing reaches the
         ' right and bottom edges.
         tempgraphic.DrawImage(cellTemp, 0, 0, (cellScale.Width + 1), (cellScale.Height + 1))
+        tempgraphic.Dispose()
+        cellTemp.Dispose()
         picBox.BackgroundImage = cellScale
         picBox.SizeMode = PictureBoxSizeMode.StretchImage
         picBox.Refresh()
