@@ -55,7 +55,7 @@ Module SmartSort
                 Else
                     CompareStrings = -1
                 End If
-            ElseIf IsNumeric(ustr1.Substring(0, 1)) And IsNumeric(ustr2.Substring(0, 1)) Then
+            ElseIf IsNumeric(Mid(ustr1, 1, 1)) And IsNumeric(Mid(ustr2, 1, 1)) Then
                 'First character numeric in both strings: do numeric compare
                 If intVal(ustr1) > intVal(ustr2) Then
                     CompareStrings = 1

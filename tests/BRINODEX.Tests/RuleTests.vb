@@ -47,9 +47,9 @@ Public Class SettingsAndSortTests
 
     <Fact>
     Public Sub StringComparerOrdersNumbersByValueAndTextByItsTrailingNumber()
-        Dim items As New ArrayList From {"A10", "b1", "a2", "10 in", "9 in", "12", "2.5"}
+        Dim items As New ArrayList From {"A10", "b1", "a2", "10 in", "", "9 in", "12", "2.5"}
         items.Sort(New SmartSort.StringComparer)
-        Assert.Equal({"2.5", "9 in", "10 in", "12", "a2", "A10", "b1"}, items.ToArray())
+        Assert.Equal({"", "2.5", "9 in", "10 in", "12", "a2", "A10", "b1"}, items.ToArray())
     End Sub
 
     <Fact>
