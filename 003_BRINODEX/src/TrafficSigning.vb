@@ -223,6 +223,7 @@ Module TrafficSigning
                         If oElem.IsTextElement Then
                             cellSign.origText(k) = CType(oElem, TextElement).Text
                             k = k + 1
+                            If k > cellSign.origText.Length - 1 Then Exit While
                         End If
                     End While
                 End If
@@ -251,6 +252,8 @@ Module TrafficSigning
             ReDim Preserve cellSign.origText(k - 1)
 
         Catch
+            cellSign.userText = Nothing
+            cellSign.origText = Nothing
         End Try
 
     End Sub
@@ -339,6 +342,7 @@ Module TrafficSigning
                 Else
                     lvl = uStnApp.ActiveDesignFile.Levels.Item(level)
                     oElem.let_Level(lvl)
+                    oElem.Rewrite()
                     oElem.Redraw(MsdDrawingMode.msdDrawingModeNormal)
                 End If
             End While

@@ -410,13 +410,15 @@ Public Class ctlTrafficSigning
         End Select
 
         '/* Get the child node now that the array was determined */
-        For j = 0 To UBound(currSign.origText)
-            ' Children are added in array order and stop at the first empty entry. A child's Index
-            ' therefore equals its position in userText and origText.
-            If currSign.origText(j) = "" Then Exit For
-            subNode = currentNode.Nodes.Add(currSign.userText(j))
-            subNode.Tag = currSign.origText(j)
-        Next
+        If Not currSign.origText Is Nothing Then
+            For j = 0 To UBound(currSign.origText)
+                ' Children are added in array order and stop at the first empty entry. A child's
+                ' Index therefore equals its position in userText and origText.
+                If currSign.origText(j) = "" Then Exit For
+                subNode = currentNode.Nodes.Add(currSign.userText(j))
+                subNode.Tag = currSign.origText(j)
+            Next
+        End If
 
         '/* make the subnodes visible */
         currentNode.Expand()

@@ -100,6 +100,22 @@ Public Class TrafficSigningTests
     End Sub
 
     <Fact>
+    Public Sub ASignWhoseCellWasMissingIsReadWhenItIsChosenAgain()
+        Using s As New PanelSession
+            Dim panel As ctlTrafficSigning = s.ShowSigning()
+            Dim cellList As String = Environment.GetEnvironmentVariable("MS_CELLLIST")
+            ustnInterface.uStnApp = New Bentley.Interop.MicroStationDGN.Application
+            Environment.SetEnvironmentVariable("MS_CELLLIST", "")
+            panel.tvwSigns.SelectedNode = panel.tvwSigns.Nodes(3)
+            Assert.Empty(panel.tvwSigns.Nodes(3).Nodes)
+            Environment.SetEnvironmentVariable("MS_CELLLIST", cellList)
+            panel.tvwSigns.SelectedNode = panel.tvwSigns.Nodes(2)
+            panel.tvwSigns.SelectedNode = panel.tvwSigns.Nodes(3)
+            Assert.Equal({"SPEED", "LIMIT", "55"}, panel.tvwSigns.Nodes(3).Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text).ToArray())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub EditedSignTextIsKeptInTheSettingsFile()
         Using s As New PanelSession
             Dim structures(10) As String
