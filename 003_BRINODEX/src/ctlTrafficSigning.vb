@@ -10,7 +10,7 @@ Public Class ctlTrafficSigning
     Dim currAryType As TrafficSigning.arrayTypes
     Dim currSign As TrafficSigning.SIGNS '/* keeps reference to current sign catagory */
 
-    Private Declare Function GetAsyncKeyState Lib "user32" (ByVal vKey As Long) As Integer
+    Private Declare Function GetAsyncKeyState Lib "user32" (ByVal vKey As Integer) As Integer
 
     Dim topNames(100) As String
     Dim topCount As Integer
@@ -483,7 +483,7 @@ Public Class ctlTrafficSigning
         Dim currentNode As TreeNode = tvwSigns.SelectedNode
         ' This relies on the same Index-to-array match as Reset. The edited text goes only into
         ' userText, and origText stays as the reset value.
-        currSign.userText(currentNode.Index) = e.Label
+        If e.Label IsNot Nothing Then currSign.userText(currentNode.Index) = e.Label
     End Sub '/* tvwSigns_AfterLabelEdit */
     Private Sub btnApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApply.Click
         Dim rotation As Double

@@ -23,6 +23,8 @@ Public Class TrafficSigningTests
             Assert.Equal({"SPEED", "LIMIT", "55"}, sign.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text).ToArray())
             panel.tvwSigns.SelectedNode = sign.Nodes(2)
             PanelSession.Invoke(panel, "tvwSigns_AfterLabelEdit", panel.tvwSigns, New NodeLabelEditEventArgs(sign.Nodes(2), "45"))
+            ' a cancelled edit keeps the text
+            PanelSession.Invoke(panel, "tvwSigns_AfterLabelEdit", panel.tvwSigns, New NodeLabelEditEventArgs(sign.Nodes(2)))
             panel.rbnExisting.PerformClick()
             panel.btn2.PerformClick()
             s.Lines()
