@@ -129,7 +129,7 @@ ByVal lParam As Int32) As IntPtr
 #Region " IDisposable Support "
     Public Sub Dispose() Implements IDisposable.Dispose
         If Not Me.Handle.Equals(IntPtr.Zero) Then
-            Me.ReleaseHandle()
+            Me.DestroyHandle()
         End If
     End Sub
     ''' <summary>
