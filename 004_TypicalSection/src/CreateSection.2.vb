@@ -57,9 +57,9 @@ Partial Module CreateSection
             End If
             numer = 1
             denom = 1
-            ' The search stops only when numer/denom equals frac exactly as a Double. For 0.75 it
+            ' The search stops when numer/denom is within 1e-5 of frac. For 0.75 it
             ' passes 2/2, 2/3, 3/3 and ends at 3/4.
-            While (numer / denom) <> frac
+            While System.Math.Abs((numer / denom) - frac) > 0.00001
                 If (numer / denom) < frac Then
                     numer = numer + 1
                 Else
