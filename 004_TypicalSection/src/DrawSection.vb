@@ -537,13 +537,6 @@ Module DrawSection
             End If
         End If
 
-        dimEle = ustnInterface.uStnApp.CreateLineElement2(Nothing, lnePt, jnkPt)
-        If writeOn = True Then
-            dimEle.GraphicGroup = gGraphicGroup
-            ustnInterface.uStnApp.ActiveModelReference.AddElement(dimEle)
-        End If
-
-        dimEle.Redraw(MsdDrawingMode.msdDrawingModeNormal)
         angle = Math.Atan2(p2(1) - p1(1), p2(0) - p1(0))
         ' An arm of 0.811 at 9.46° off the leader puts the arrow's far corner 0.8 along and 0.1333
         ' to one side. Stepping 0.2666 at right angles reaches the other corner, so the head is

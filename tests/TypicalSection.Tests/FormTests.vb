@@ -61,6 +61,8 @@ Public Class FormTests
             Assert.Contains("text=""1.5 Inches Top Lift""", output)
             Assert.Contains("text=""12' LANE""", output)
             Assert.Contains("ustn add cell level=DRAFT_MISC_3 cell=PGL at=(100,50)", output)
+            ' one leader line to the profile grade note
+            Assert.Single(output.Split(CChar(vbLf)), Function(l) l.StartsWith("ustn add line level=DRAFT_Text-1 points=(100,50) (103,53)"))
             Assert.Empty(m.Texts)
             Assert.Equal(FormWindowState.Normal, f.WindowState)
         End Using
