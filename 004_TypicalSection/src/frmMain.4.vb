@@ -40,7 +40,7 @@ Partial Public Class frmMain
 
         ' The path is wrapped in quotes so that spaces in StartupPath do not split the
         ' command.
-        uStnApp.CadInputQueue.SendCommand("MDL LOAD """ & TypicalPath & """" + "NOMENU")
+        uStnApp.CadInputQueue.SendCommand("MDL LOAD """ & TypicalPath & """" + " NOMENU")
 
         ' Turn on Annotation Scale.
         AnnotationScaleON()
@@ -753,7 +753,7 @@ Partial Public Class frmMain
             End If
         End If
         If medType = "Paved" Then
-            If (txtLM.Value + txtRM.Value) < 0 Then
+            If (txtLM.Value + txtRM.Value) <= 0 Then
                 MsgBoxOnTop("A paved median must total more than 0 feet.", MessageBoxButtons.OK, "Error", MessageBoxIcon.Exclamation, Nothing)
                 Exit Sub
             End If

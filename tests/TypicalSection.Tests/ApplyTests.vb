@@ -43,6 +43,9 @@ Public Class ApplyTests
             f.rbnMedMountable.Checked = True
             f.txtLM.Value = 2 : f.txtRM.Value = 2
             Assert.Equal({"A mountable median must total at least 4.66 feet."}, Apply(f, output))
+            f.rbnMedPaved.Checked = True
+            f.txtLM.Value = 0 : f.txtRM.Value = 0
+            Assert.Equal({"A paved median must total more than 0 feet."}, Apply(f, output))
             f.rbnMedDepressed.Checked = True
             f.txtLM.Value = 10 : f.txtRM.Value = 10
             Assert.Equal({"A depressed median must total at least 24 feet."}, Apply(f, output))

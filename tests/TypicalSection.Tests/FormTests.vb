@@ -14,7 +14,7 @@ Public Class FormTests
     Public Sub StartSendsTheKeyinsAndShowsTheDefaults()
         Dim output As String = Nothing
         Using f As frmMain = Started(output)
-            Assert.Contains("ustn command: MDL LOAD """ & Path.Combine(Application.StartupPath, "CDOTMDL_V8i.ma") & """", output)
+            Assert.Contains("ustn command: MDL LOAD """ & Path.Combine(Application.StartupPath, "CDOTMDL_V8i.ma") & """ NOMENU", output)
             Assert.Contains("ustn command: lock useannotationscale on", output)
             Assert.Contains("ustn command: lock association on", output)
             Assert.Contains("ustn command: model set annotationscale 10", output)
