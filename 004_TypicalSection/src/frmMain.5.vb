@@ -13,7 +13,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub loadFile(ByVal fileName As String)
         Dim sInput As String
-        Dim inStream As IO.StreamReader
+        Dim inStream As IO.StreamReader = Nothing
         Dim aryParm() As String
         ' Files whose first line is not "Version ..." are read as version 1, the layout without
         ' the two median lines.
@@ -128,6 +128,8 @@ Partial Public Class frmMain
 
         Catch
             WindowPos.MsgBoxOnTop("Error reading file", , , MessageBoxIcon.Information)
+        Finally
+            If inStream IsNot Nothing Then inStream.Close()
         End Try
 
     End Sub
