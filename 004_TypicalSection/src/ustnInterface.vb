@@ -249,7 +249,8 @@ Module ustnInterface
 
             Catch
 
-                'Do nothing and keep waiting for input
+                'Keep waiting for input while CAD is still running
+                If isCADStillRunning() = False Then Exit Function
 
             End Try
 
