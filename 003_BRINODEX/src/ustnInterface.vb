@@ -200,7 +200,7 @@ Module ustnInterface
         Dim cadInput As Bentley.Interop.MicroStationDGN.CadInputMessage = Nothing
         Dim retVal As Integer = -1
         ' Blocks until MicroStation delivers input. Errors from GetInput are swallowed and the
-        ' wait continues.
+        ' wait continues while MicroStation runs.
         While cadInput Is Nothing
             Try
                 cadInput = uStnApp.CadInputQueue.GetInput(MsdCadInputType.msdCadInputTypeDataPoint, _
@@ -209,6 +209,7 @@ Module ustnInterface
                                                   MsdCadInputType.msdCadInputTypeAny)
 
             Catch
+                If Not isCADStillRunning() Then Exit Function
             End Try
 
         End While
