@@ -792,7 +792,7 @@ chkShowCells.CheckedChanged, chkShowAll.CheckedChanged, chkShowPatterns.CheckedC
     If currRadio Is Nothing Then Exit Sub
     If currRadio.Tag Is Nothing Then Exit Sub
 
-    Dim sqlStr As String
+    Dim orSep As String
     Dim datDB As OleDb.OleDbDataAdapter
     Dim cmdString As String
     Dim menuRow As DataRow
@@ -806,7 +806,7 @@ chkShowCells.CheckedChanged, chkShowAll.CheckedChanged, chkShowPatterns.CheckedC
     Dim bIsExisting As Boolean
     Dim parentID As String
     Dim strIDs() As String
-    Dim ID As String
+    Dim sqlStr As String
 
     bIsExisting = False
 
@@ -842,17 +842,17 @@ chkShowCells.CheckedChanged, chkShowAll.CheckedChanged, chkShowPatterns.CheckedC
     ' "WHERE ParentID = 12 OR ParentID = 15 ORDER BY Caption".
     If parentID.IndexOf(",") > 0 Then
       strIDs = parentID.Split(",".ToCharArray)
-      sqlStr = ""
-      ID = "SELECT * from [" & tableName & "] WHERE "
+      orSep = ""
+      sqlStr = "SELECT * from [" & tableName & "] WHERE "
       For Each s As String In strIDs
-        ID = ID & sqlStr & "ParentID = " & s
-        sqlStr = " OR "
+        sqlStr = sqlStr & orSep & "ParentID = " & s
+        orSep = " OR "
       Next
-      ID = ID & " ORDER BY Caption"
+      sqlStr = sqlStr & " ORDER BY Caption"
     Else
-            ID = "SELECT * from [" & tableName & "] WHERE ParentID = " & parentID & " ORDER BY Caption"
+            sqlStr = "SELECT * from [" & tableName & "] WHERE ParentID = " & parentID & " ORDER BY Caption"
     End If
-    datDB = New OleDb.OleDbDataAdapter(ID, menuConn)
+    datDB = New OleDb.OleDbDataAdapter(sqlStr, menuConn)
         myDS = New DataSet()
         datDB.Fill(myDS, tableName)
         ' hack to see if we need to pop up a list of cells
