@@ -443,7 +443,7 @@ Friend Class frmMain
 
     Private Sub TreeViewGroups_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles TreeViewGroups.Resize
         Dim tDbl As Double
-        Dim tWidth As Integer
+        Dim tHeight As Integer
 
         Globals.gSplitLeft = Me.Panel1.Width
 
@@ -486,58 +486,58 @@ Friend Class frmMain
                         ' control's group box, and it stays within 0..80. For example, top 400,
                         ' group box bottom 450 and height 80 gives 480 > 450, so the height
                         ' becomes 50.
-                        tWidth = tTop + Globals.gPicBox.Height
+                        tHeight = tTop + Globals.gPicBox.Height
                         Dim wfBot As Integer = Globals.wfTrafficSigning.gbxSigns.Top + Globals.wfTrafficSigning.gbxSigns.Height
 
-                        If tWidth > wfBot Then
+                        If tHeight > wfBot Then
                             If wfBot < tTop Then
-                                tWidth = 0
+                                tHeight = 0
                             Else
-                                tWidth = wfBot - tTop
+                                tHeight = wfBot - tTop
                             End If
-                        ElseIf tWidth <= wfBot Then
-                            tWidth = wfBot - tTop
+                        ElseIf tHeight <= wfBot Then
+                            tHeight = wfBot - tTop
                         Else
-                            tWidth = 80
+                            tHeight = 80
                         End If
 
-                        If tWidth < 0 Then
-                            tWidth = 0
+                        If tHeight < 0 Then
+                            tHeight = 0
                         End If
-                        If tWidth > 80 Then
-                            tWidth = 80
+                        If tHeight > 80 Then
+                            tHeight = 80
                         End If
 
-                        Globals.gPicBox.Height = tWidth
+                        Globals.gPicBox.Height = tHeight
                     ElseIf Globals.currControl.Name = "ctlStandard" Then
 
                         Globals.TranslateCoordinates(tLeft, tTop)
-                        tWidth = tTop + Globals.gPicBox.Height
+                        tHeight = tTop + Globals.gPicBox.Height
                         ' Same clipping as the sign control, against gbxMain, with a ceiling of
                         ' 88.
                         Dim wfBot As Integer = Globals.wfStandard.gbxMain.Top + Globals.wfStandard.gbxMain.Height
 
-                        If tWidth > wfBot Then
+                        If tHeight > wfBot Then
                             If wfBot < tTop Then
-                                tWidth = 0
+                                tHeight = 0
 
                             Else
-                                tWidth = wfBot - tTop
+                                tHeight = wfBot - tTop
                             End If
-                        ElseIf tWidth <= wfBot Then
-                            tWidth = wfBot - tTop
+                        ElseIf tHeight <= wfBot Then
+                            tHeight = wfBot - tTop
                         Else
-                            tWidth = 88
+                            tHeight = 88
                         End If
 
-                        If tWidth < 0 Then
-                            tWidth = 0
+                        If tHeight < 0 Then
+                            tHeight = 0
                         End If
-                        If tWidth > 88 Then
-                            tWidth = 88
+                        If tHeight > 88 Then
+                            tHeight = 88
                         End If
 
-                        Globals.gPicBox.Height = tWidth
+                        Globals.gPicBox.Height = tHeight
                     End If
                 End If
             End If
