@@ -258,38 +258,37 @@ Public Class frmCreateText
     Private Sub ComboBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ComboBox1.KeyPress
         Dim cbo As ComboBox = CType(sender, ComboBox)
         Dim KeyAscii As Integer
-        Dim blnCancel As Boolean
+        Dim blnAccept As Boolean
 
         If Label1.Text <> "Size:" Then
-            ' Here blnCancel = True means the key is let through.
-            blnCancel = True
+            blnAccept = True
             Exit Sub
         End If
         KeyAscii = Asc(e.KeyChar)
-        blnCancel = False
+        blnAccept = False
         ' Control keys such as Backspace are always allowed.
         If KeyAscii < 32 Then
-            blnCancel = True
+            blnAccept = True
         ElseIf KeyAscii >= 48 And KeyAscii <= 57 Then  '0 to 9
             ' Digits and the decimal point are allowed only until a foot or inch mark has been
             ' typed.
-            If (InStr(cbo.Text, """") = 0 And InStr(cbo.Text, "'") = 0) Then blnCancel = True
+            If (InStr(cbo.Text, """") = 0 And InStr(cbo.Text, "'") = 0) Then blnAccept = True
         ElseIf KeyAscii = 46 Then   'decimal
             If (InStr(cbo.Text, """") = 0 And InStr(cbo.Text, "'") = 0) Then
                 If InStr(cbo.Text, CStr(Chr(KeyAscii))) = 0 Then
-                    blnCancel = True
+                    blnAccept = True
                 Else
                     If InStr(cbo.SelectedText, CStr(Chr(KeyAscii))) <> 0 Then
-                        blnCancel = True
+                        blnAccept = True
                     End If
                 End If
             End If
         ElseIf ((KeyAscii = 34 Or KeyAscii = 39)) Then  'inches and feet
             ' Only one unit mark is allowed: either feet or inches, not both.
-            If (InStr(cbo.Text, """") = 0 And InStr(cbo.Text, "'") = 0) Then blnCancel = True
+            If (InStr(cbo.Text, """") = 0 And InStr(cbo.Text, "'") = 0) Then blnAccept = True
         End If
         ' Setting Handled drops any key not accepted above, and the Beep signals the refusal.
-        If Not blnCancel Then
+        If Not blnAccept Then
             e.Handled = True
             Beep()
         End If
