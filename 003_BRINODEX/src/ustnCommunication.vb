@@ -30,7 +30,7 @@ ByVal lParam As Int32) As IntPtr
 
     Const CDOTENDMENU As String = "CDOTENDMENU"
 
-    Dim CDOTMINIMIZE_MassageID As IntPtr    'Minimize OBNEVEX Command
+    Dim CDOTMINIMIZE_MessageID As IntPtr    'Minimize OBNEVEX Command
     Dim CDOTRESTORE_MessageID As IntPtr           'Unminimize OBNEVEX  Command
     Dim CDOTMODELPROP_MessageID As IntPtr           'Model properties message
     Dim CDOTPROPANNSCL_MessageID As IntPtr           'Annotation scale message
@@ -81,11 +81,11 @@ ByVal lParam As Int32) As IntPtr
     Public ReadOnly Property MINIMIZE_MESSAGEID() As IntPtr
 
         Get
-            If CDOTMINIMIZE_MassageID.Equals(IntPtr.Zero) Then
-                CDOTMINIMIZE_MassageID = RegisterWindowMessage(CDOTMINIMIZE)
+            If CDOTMINIMIZE_MessageID.Equals(IntPtr.Zero) Then
+                CDOTMINIMIZE_MessageID = RegisterWindowMessage(CDOTMINIMIZE)
 
             End If
-            Return CDOTMINIMIZE_MassageID
+            Return CDOTMINIMIZE_MessageID
         End Get
 
     End Property
