@@ -210,8 +210,8 @@ Public Class ctlStandard
         ToolTip1.SetToolTip(chkShowPatterns, "Show Pattern")
 
         'Set location of picture box to the left of report
-        If gPicLocation = 2 Or gPicLocation = 2 Then
-            gPicLocation = 2
+        If gPicLocation = PIC_LOC_BTN Or gPicLocation = PIC_LOC_BTN Then
+            gPicLocation = PIC_LOC_BTN
             TranslateCoordinates(x, y)
             gPicBox.Left = x
             gPicBox.Top = y

@@ -136,7 +136,7 @@ Public Class ctlTrafficSigning
         End Try
 
         '/* show the picbox unless the location is disabled */
-        If gPicLocation = 3 Then
+        If gPicLocation = PIC_LOC_TOP Then
             pbxTrafficSmall.Visible = False
             TranslateCoordinates(tmpX, tmpY)
             gPicBox.Left = tmpX
@@ -146,7 +146,7 @@ Public Class ctlTrafficSigning
             gPicBox.Visible = True
             gPicBox.BringToFront()
             ChangeCellImage(gPicBox, gCurrImage)
-        ElseIf gPicLocation = 2 Then
+        ElseIf gPicLocation = PIC_LOC_BTN Then
             pbxTrafficBig.Visible = False
             TranslateCoordinates(tmpX, tmpY)
             gPicBox.Left = tmpX

@@ -64,7 +64,7 @@ Friend Class frmMain
         ' Slots are numbered as movePicBox_Mouseup sets them: 1 is left/right under the tree, 2 is
         ' above/below the standard control, 3 is above/below the sign control.
         Globals.gPicLocation = CInt(Globals.gConfig.PreviewLocation)
-        If Globals.gPicLocation = 1 Then
+        If Globals.gPicLocation = Globals.PIC_LOC_MAIN Then
             Me.pbxMain.Visible = True
             Dim tLeft As Integer
             Dim tTop As Integer
@@ -265,7 +265,7 @@ Friend Class frmMain
         ' if the file selection window is too SHORT, the stretch uses are unable to select an IMG 
         ' graphic for the bottom of the list
 
-        If Globals.gPicLocation = 2 And Globals.gPicBox.Height < 80 Then
+        If Globals.gPicLocation = Globals.PIC_LOC_BTN And Globals.gPicBox.Height < 80 Then
             Globals.gPicBox.Height = 80
             Globals.ChangeCellImage(Globals.gPicBox, Globals.gCurrImage)
         End If
@@ -304,17 +304,17 @@ Friend Class frmMain
 
         ' TranslateCoordinates works from the current gPicLocation. It is set to each slot in turn
         ' to collect the three candidate positions, and the final slot is chosen further down.
-        Globals.gPicLocation = 2
+        Globals.gPicLocation = Globals.PIC_LOC_BTN
         Globals.TranslateCoordinates(theX, theY)
         aboveBelowStandard(0) = theX
         aboveBelowStandard(1) = theY
 
-        Globals.gPicLocation = 3
+        Globals.gPicLocation = Globals.PIC_LOC_TOP
         Globals.TranslateCoordinates(theX, theY)
         aboveBelowSign(0) = theX
         aboveBelowSign(1) = theY
 
-        Globals.gPicLocation = 1
+        Globals.gPicLocation = Globals.PIC_LOC_MAIN
         Globals.TranslateCoordinates(theX, theY)
         leftRightStandard(0) = theX
         leftRightStandard(1) = theY
@@ -344,14 +344,14 @@ Friend Class frmMain
                 Me.TreeViewGroups.Height = Me.Height - 100
                 ' If aboveBelow < ExamplePic, set the examplePic to the same width as tbe treevew
                 If Globals.currControl.Name = "ctlTrafficSigning" Then
-                    Globals.gPicLocation = 3
+                    Globals.gPicLocation = Globals.PIC_LOC_TOP
                     ' Preview sizes per slot: slot 3 with the sign control is 136, slot 2 is 80
                     ' for signs and 88 for the standard control, and slot 1 is 120. The tree is
                     ' then made 100 or 230 pixels shorter than the form.
                     Globals.gPicBox.Width = 136
                     Globals.gPicBox.Height = 136
                 ElseIf Globals.currControl.Name = "ctlStandard" Then
-                    Globals.gPicLocation = 2
+                    Globals.gPicLocation = Globals.PIC_LOC_BTN
                     Globals.gPicBox.Width = 88
                     Globals.gPicBox.Height = 88
                 End If
@@ -360,7 +360,7 @@ Friend Class frmMain
             Else
                 'Go left right...
                 Me.TreeViewGroups.Height = Me.Height - 230
-                Globals.gPicLocation = 1
+                Globals.gPicLocation = Globals.PIC_LOC_MAIN
                 Globals.gPicBox.Width = 120
                 Globals.gPicBox.Height = 120
                 Globals.gPicBox.Left = leftRightStandard(0)
@@ -370,7 +370,7 @@ Friend Class frmMain
         ElseIf Globals.DistanceTo(sX, sY, aboveBelowStandard(0), aboveBelowStandard(1)) < Globals.DistanceTo(sX, sY, leftRightStandard(0), leftRightStandard(1)) Then
             'go above below...
             Me.TreeViewGroups.Height = Me.Height - 100
-            Globals.gPicLocation = 2
+            Globals.gPicLocation = Globals.PIC_LOC_BTN
             If Globals.currControl.Name = "ctlTrafficSigning" Then
                 Globals.gPicBox.Width = 80
                 Globals.gPicBox.Height = 80
@@ -384,7 +384,7 @@ Friend Class frmMain
         Else
             ' Go left right...
             Me.TreeViewGroups.Height = Me.Height - 230
-            Globals.gPicLocation = 1
+            Globals.gPicLocation = Globals.PIC_LOC_MAIN
             Globals.gPicBox.Width = 120
             Globals.gPicBox.Height = 120
             Globals.gPicBox.Left = leftRightStandard(0)
@@ -430,7 +430,7 @@ Friend Class frmMain
             ' showing. Any exception just leaves the layout as it is.
             Me.TreeViewGroups.Height = Me.Height - 100
             Globals.TranslateCoordinates(tLeft, tTop)
-            If Globals.gPicLocation = 1 And bShowPicBox Then
+            If Globals.gPicLocation = Globals.PIC_LOC_MAIN And bShowPicBox Then
                 Me.TreeViewGroups.Height = Me.Height - 230
             End If
             Globals.gPicBox.Left = tLeft
@@ -459,7 +459,7 @@ Friend Class frmMain
             If Not bShowPicBox Then
                 Exit Sub
             End If
-            If Globals.gPicLocation = 1 Then
+            If Globals.gPicLocation = Globals.PIC_LOC_MAIN Then
                 tDbl = (Me.TreeViewGroups.Width - Me.pbxMain.Width) / 2
                 If tDbl < 0 Then
                     Me.pbxMain.Left = 10
@@ -475,7 +475,7 @@ Friend Class frmMain
                 Globals.gPicBox.BringToFront()
             End If
 
-            If Globals.gPicLocation = 2 Then
+            If Globals.gPicLocation = Globals.PIC_LOC_BTN Then
                 If Globals.currControl IsNot Nothing Then
                     Dim tTop As Integer
                     Dim tLeft As Integer
