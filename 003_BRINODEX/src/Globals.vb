@@ -148,11 +148,11 @@ Module Globals
     End Sub
 
     Public Function DEGRAD(ByVal a As Double) As Double
-        Return a * 3.14159265358979 / 180.0
+        Return a * PI / 180.0
     End Function
 
     Public Function RADDEG(ByVal a As Double) As Double
-        Return a * 180.0 / 3.14159265358979
+        Return a * 180.0 / PI
     End Function
 
     ''' <summary>
