@@ -288,8 +288,7 @@ Module TrafficSigning
             Dim cellElem As CellElement
 
             Try
-                ' Axis 2 is Z, so the symbol rotates in the drawing plane.
-                cellElem = uStnApp.CreateCellElement2(cellName, origin, scl, True, uStnApp.Matrix3dFromAxisAndRotationAngle(2, angle))
+                cellElem = uStnApp.CreateCellElement2(cellName, origin, scl, True, uStnApp.Matrix3dFromAxisAndRotationAngle(MsdRotationAxis.msdRotationAxisZ, angle))
             Catch
                 MsgBoxOnTop("Cell " & cellName & " is not available; please attach the missing cell library from" & vbCrLf & vbCrLf & gRootPath & "\Standards-Global\MicroStation\Cell", MessageBoxButtons.OK, "Traffic Menu Error", MessageBoxIcon.Hand, Nothing)
                 Exit Function
@@ -379,7 +378,7 @@ Module TrafficSigning
             'Actually add the cell
             Dim cellElem As CellElement
             Try
-                cellElem = uStnApp.CreateCellElement2(cellName, origin, scl, True, uStnApp.Matrix3dFromAxisAndRotationAngle(2, angle))
+                cellElem = uStnApp.CreateCellElement2(cellName, origin, scl, True, uStnApp.Matrix3dFromAxisAndRotationAngle(MsdRotationAxis.msdRotationAxisZ, angle))
             Catch
                 MsgBoxOnTop("Cell " & cellName & " is not available; please attach the missing cell library from" & vbCrLf & vbCrLf & gRootPath & "\Standards-Global\MicroStation\Cell", MessageBoxButtons.OK, "Traffic Menu Error", MessageBoxIcon.Hand, Nothing)
                 Exit Function
