@@ -232,7 +232,7 @@ Public Class ctlTrafficSigning
         '/* Now that we have determined the tag from the checked radio button, fill the treeview */
         If currAryType = TrafficSigning.arrayTypes.regulatory Or currAryType = TrafficSigning.arrayTypes.all Then
             If Not regSign Is Nothing Then
-                For i = 0 To CInt(UBound(regSign))
+                For i = 0 To UBound(regSign)
                     If regSign(i).name = "" Then Exit For
                     If (regSign(i).isCSUP And CSUP) Or (Not regSign(i).isCSUP And AISC) Then
                         list.Add(regSign(i).name)
@@ -242,7 +242,7 @@ Public Class ctlTrafficSigning
         End If
         If currAryType = TrafficSigning.arrayTypes.warning Or currAryType = TrafficSigning.arrayTypes.all Then
             If Not warnSign Is Nothing Then
-                For i = 0 To CInt(UBound(warnSign))
+                For i = 0 To UBound(warnSign)
                     If warnSign(i).name = "" Then Exit For
                     If (warnSign(i).isCSUP And CSUP) Or (Not warnSign(i).isCSUP And AISC) Then
                         list.Add(warnSign(i).name)
@@ -252,7 +252,7 @@ Public Class ctlTrafficSigning
         End If
         If currAryType = TrafficSigning.arrayTypes.mType Or currAryType = TrafficSigning.arrayTypes.all Then
             If Not mSign Is Nothing Then
-                For i = 0 To CInt(UBound(mSign))
+                For i = 0 To UBound(mSign)
                     If mSign(i).name = "" Then Exit For
                     If (mSign(i).isCSUP And CSUP) Or (Not mSign(i).isCSUP And AISC) Then
                         list.Add(mSign(i).name)
@@ -262,7 +262,7 @@ Public Class ctlTrafficSigning
         End If
         If currAryType = TrafficSigning.arrayTypes.dType Or currAryType = TrafficSigning.arrayTypes.all Then
             If Not dSign Is Nothing Then
-                For i = 0 To CInt(UBound(dSign))
+                For i = 0 To UBound(dSign)
                     If dSign(i).name = "" Then Exit For
                     If (dSign(i).isCSUP And CSUP) Or (Not dSign(i).isCSUP And AISC) Then
                         list.Add(dSign(i).name)
@@ -273,7 +273,7 @@ Public Class ctlTrafficSigning
         ' The Top category is listed only on its own and is not part of "all".
         If currAryType = TrafficSigning.arrayTypes.top Then
             If Not topSign Is Nothing Then
-                For i = 0 To CInt(UBound(topSign))
+                For i = 0 To UBound(topSign)
                     If topSign(i).name = "" Then Exit For
                     If (topSign(i).isCSUP And CSUP) Or (Not topSign(i).isCSUP And AISC) Then
                         list.Add(topSign(i).name)
@@ -284,7 +284,7 @@ Public Class ctlTrafficSigning
 
         If currAryType = TrafficSigning.arrayTypes.other Or currAryType = TrafficSigning.arrayTypes.all Then
             If Not otherSign Is Nothing Then
-                For i = 0 To CInt(UBound(otherSign))
+                For i = 0 To UBound(otherSign)
                     If otherSign(i).name = "" Then Exit For
                     If (otherSign(i).isCSUP And CSUP) Or (Not otherSign(i).isCSUP And AISC) Then
                         list.Add(otherSign(i).name)
