@@ -223,7 +223,7 @@ Public Class ctlTrafficSigning
 
         ' This relies on single-digit names: rbn7 gives "7", which Load maps back to the button.
         gConfig.TrafficSignButton = currentRadioButton.Name.Substring(currentRadioButton.Name.Length - 1)
-        currAryType = CType(CType(currentRadioButton.Tag, Integer), TrafficSigning.arrayTypes)
+        currAryType = CType(currentRadioButton.Tag, TrafficSigning.arrayTypes)
 
         '/* Clear the treeview and selection */
         tvwSigns.SelectedNode = Nothing '/* this forces an afterselect is problems occur */
