@@ -496,27 +496,27 @@ Public Class UserSettings
                 setting = New menuSetting
                 ' Name through DialogSize are required. A missing attribute gives Nothing from
                 ' GetNamedItem, and the resulting exception stops the whole Load.
-                setting.Name = configElement.Attributes.GetNamedItem("Name").Value.ToString
-                setting.Status = configElement.Attributes.GetNamedItem("Status").Value.ToString
-                setting.Button = configElement.Attributes.GetNamedItem("Button").Value.ToString
-                setting.strType = configElement.Attributes.GetNamedItem("TypeStr").Value.ToString
-                setting.showLines = CType(configElement.Attributes.GetNamedItem("ShowLines").Value.ToString, Boolean)
-                setting.showText = CType(configElement.Attributes.GetNamedItem("ShowText").Value.ToString, Boolean)
-                setting.showCells = CType(configElement.Attributes.GetNamedItem("ShowCells").Value.ToString, Boolean)
-                setting.showPatterns = CType(configElement.Attributes.GetNamedItem("ShowPatterns").Value.ToString, Boolean)
-                setting.dialogSize = configElement.Attributes.GetNamedItem("DialogSize").Value.ToString
+                setting.Name = configElement.Attributes.GetNamedItem("Name").Value
+                setting.Status = configElement.Attributes.GetNamedItem("Status").Value
+                setting.Button = configElement.Attributes.GetNamedItem("Button").Value
+                setting.strType = configElement.Attributes.GetNamedItem("TypeStr").Value
+                setting.showLines = CType(configElement.Attributes.GetNamedItem("ShowLines").Value, Boolean)
+                setting.showText = CType(configElement.Attributes.GetNamedItem("ShowText").Value, Boolean)
+                setting.showCells = CType(configElement.Attributes.GetNamedItem("ShowCells").Value, Boolean)
+                setting.showPatterns = CType(configElement.Attributes.GetNamedItem("ShowPatterns").Value, Boolean)
+                setting.dialogSize = configElement.Attributes.GetNamedItem("DialogSize").Value
                 ' Command and PickString share one Try. If only PickString is missing,
                 ' StartCommand is reset to "" as well.
                 Try
-                    setting.StartCommand = configElement.Attributes.GetNamedItem("Command").Value.ToString
-                    setting.PickString = configElement.Attributes.GetNamedItem("PickString").Value.ToString
+                    setting.StartCommand = configElement.Attributes.GetNamedItem("Command").Value
+                    setting.PickString = configElement.Attributes.GetNamedItem("PickString").Value
                 Catch ex As Exception
                     setting.StartCommand = ""
                     setting.PickString = ""
                 End Try
                 Try
                     ' A missing or non-numeric FilterIndex falls back to 1.
-                    setting.filterIndex = CType(configElement.Attributes.GetNamedItem("FilterIndex").Value.ToString, Integer)
+                    setting.filterIndex = CType(configElement.Attributes.GetNamedItem("FilterIndex").Value, Integer)
                 Catch ex As Exception
                     setting.filterIndex = 1
                 End Try
@@ -641,14 +641,14 @@ Public Class UserSettings
         If Not element Is Nothing Then
             For Each configElement In element.ChildNodes
                 setting = New stringList
-                setting.name = configElement.Attributes.GetNamedItem("Name").Value.ToString
+                setting.name = configElement.Attributes.GetNamedItem("Name").Value
                 setting.strings = New ArrayList
                 i = 1
                 Do
                     Try
                         ' At most maxstrings (10) strings are read. A gap ends the list: str1,
                         ' str2, str4 loads two strings.
-                        setting.strings.Add(configElement.Attributes.GetNamedItem("str" & i.ToString).Value.ToString.Replace("<#>", Chr(34)))
+                        setting.strings.Add(configElement.Attributes.GetNamedItem("str" & i.ToString).Value.Replace("<#>", Chr(34)))
                     Catch ex As Exception
                         Exit Do
                     End Try
@@ -771,12 +771,12 @@ Public Class UserSettings
         If Not element Is Nothing Then
             For Each configElement In element.ChildNodes
                 setting = New stringList
-                setting.name = configElement.Attributes.GetNamedItem("Name").Value.ToString
+                setting.name = configElement.Attributes.GetNamedItem("Name").Value
                 setting.strings = New ArrayList
                 i = 1
                 Do
                     Try
-                        setting.strings.Add(configElement.Attributes.GetNamedItem("str" & i.ToString).Value.ToString.Replace("<#>", Chr(34)))
+                        setting.strings.Add(configElement.Attributes.GetNamedItem("str" & i.ToString).Value.Replace("<#>", Chr(34)))
                     Catch ex As Exception
                         Exit Do
                     End Try

@@ -48,14 +48,14 @@ Friend Class frmMain
         cfgDoc.Load(Application.StartupPath & "\BRINODEXApplications.config.xml")
         Dim rootNode As System.Xml.XmlNode = cfgDoc.SelectSingleNode("//AppConfig/add[@key='RootPath']")
         If Not rootNode Is Nothing Then
-            Globals.gRootPath = rootNode.Attributes("value").Value.ToString
+            Globals.gRootPath = rootNode.Attributes("value").Value
         Else
             Globals.gRootPath = "C:\Program Files\Workspace-BRINODEX_XM"
         End If
 
         rootNode = cfgDoc.SelectSingleNode("//AppConfig/add[@key='AccessProvider']")
         If Not rootNode Is Nothing Then
-            Globals.gAccessProvider = rootNode.Attributes("value").Value.ToString
+            Globals.gAccessProvider = rootNode.Attributes("value").Value
         Else
             Globals.gAccessProvider = "Microsoft.ACE.OLEDB.12.0"
         End If

@@ -29,7 +29,7 @@ Partial Friend Class frmMain
 
         'global root path variable
         If Not XmlNodeSettings Is Nothing Then
-            gRootPath = XmlNodeSettings.Attributes("value").Value.ToString
+            gRootPath = XmlNodeSettings.Attributes("value").Value
         Else
             gRootPath = "C:\Workspace\Workspace-BRINODEX_V8i"
         End If
