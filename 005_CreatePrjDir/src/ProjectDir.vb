@@ -10,7 +10,7 @@ Module ProjectDir
             ByRef destDir As String, ByRef JPC As String, ByRef makePCFFile As Boolean)
 
         Dim pcfDir As String = IO.Path.GetFullPath("C:\Program Files\Workspace-BRINODEX\Standards-Local\Projects")
-        Dim pcfFile As String
+        Dim msDefDir As String
         Dim projDir As String
         Dim sheetDir As String = IO.Path.GetFullPath("C:\Program Files\Workspace-BRINODEX\Standards-Global\MicroStation\Sheet Borders")
         Dim iniDir As String = IO.Path.GetFullPath("C:\Program Files\Workspace-BRINODEX\Standards-Global\InRoads\Preferences")
@@ -99,12 +99,12 @@ Module ProjectDir
             End If
 
             'create .pcf file
-            pcfFile = Replace(projDir, "\", "/") & "/"
+            msDefDir = Replace(projDir, "\", "/") & "/"
 
-            ' pcfFile uses forward slashes and ends in "/" so entries can append subfolders
+            ' msDefDir uses forward slashes and ends in "/" so entries can append subfolders
             ' directly, e.g. "C:\Jobs\1234" becomes "C:/Jobs/1234/".
             myPCFStream.WriteLine("#----- Project Directory ----")
-            myPCFStream.WriteLine("MS_DEF=" & pcfFile)
+            myPCFStream.WriteLine("MS_DEF=" & msDefDir)
             myPCFStream.WriteLine("#----- Reference Files -----")
             ' The "=" line starts the reference search path, and each ">" line appends another
             ' folder to it.
