@@ -149,7 +149,7 @@ Module ProjectDir
     Private Sub copyFiles(ByRef sourcePath As String, ByRef destPath As String, ByRef JPC As String)
 
         Dim SubdirectoryInfo As System.IO.DirectoryInfo
-        Dim Directory As System.IO.DirectoryInfo
+        Dim sourceDir As System.IO.DirectoryInfo
         Dim FileInformation As System.IO.FileInfo
         Dim newDestPath As String
         Dim temp As String
@@ -157,9 +157,9 @@ Module ProjectDir
         'The JPC was already created by the caller.  Only the JPC# needs to be changed here
         gStsBar.Text = "Copying " & sourcePath
         gStsBar.Refresh()
-        Directory = New System.IO.DirectoryInfo(sourcePath)
+        sourceDir = New System.IO.DirectoryInfo(sourcePath)
         'Lets handle the files at this level
-        For Each FileInformation In Directory.GetFiles
+        For Each FileInformation In sourceDir.GetFiles
             ' Replace here is case-sensitive, so only the exact text "JPC#" changes.
             ' "JPC#_Plan.dgn" with JPC "12345" becomes "12345_Plan.dgn".
             temp = (Replace(FileInformation.Name(), "JPC#", JPC))
@@ -172,7 +172,7 @@ Module ProjectDir
         Next FileInformation
 
         'Now deal with the directories at this level sing a recursive call for each
-        For Each SubdirectoryInfo In Directory.GetDirectories
+        For Each SubdirectoryInfo In sourceDir.GetDirectories
             newDestPath = destPath + "\" & Replace(SubdirectoryInfo.Name(), "JPC#", JPC) 'Create a directory in the destination folder
             If Not System.IO.Directory.Exists(newDestPath) Then
                 ' Nothing catches an error here, so a folder that cannot be created raises out to
