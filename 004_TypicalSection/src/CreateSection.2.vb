@@ -163,7 +163,7 @@ Partial Module CreateSection
         PointOnLine = False
 
         ptside = SideOfLine(pt(0), pt(1), aline(0), aline(1), aline(2), aline(3))
-        If ptside = 0 Then
+        If ptside = ISIDE_ON Then
             If aline(0) < aline(2) Then
                 ' The tolerance lets endpoints and axis-parallel segments pass despite rounding.
                 xsmall = aline(0) - 0.00001
@@ -266,12 +266,12 @@ Partial Module CreateSection
         ' The distance is the cross product over the segment length. For example, segment
         ' (0,0)-(0,10) with pt (1,5) gives dET=-10, dTP=-1, distance 1, right side.
         If (perpD <= 1.0E-05) Then
-            SideOfLine = 0
+            SideOfLine = ISIDE_ON
         ElseIf dTP > 0 Then
             ' A positive dTP is the left side of the Beg-to-End direction.
-            SideOfLine = -1
+            SideOfLine = ISIDE_LEFT
         Else
-            SideOfLine = 1
+            SideOfLine = ISIDE_RIGHT
         End If
 
         ' Reached only on the non -2 paths; the -2 exit leaves perpDist as passed.
