@@ -165,7 +165,7 @@ Partial Module CreateSection
 
         If (edge(0) - inner(0)) * flag > 0 Then
             Dim midX As Double = (inner(0) + edge(0)) / 2
-            Dim slopeTxt As String = formatValue(Abs(crossSection) * 100, 0, 1) & "%"
+            Dim slopeTxt As String = formatValue(Abs(crossSlope) * 100, 0, 1) & "%"
             createText(midX, SurfaceY(inner, midX) + xth, getAngle(If(flag = ISIDE_LEFT, edge, inner), If(flag = ISIDE_LEFT, inner, edge)), slopeTxt, True)
         End If
         If wzo > 0 Then
@@ -356,7 +356,7 @@ Partial Module CreateSection
     ''' Height of the pavement top at x, falling by the cross slope from the start point.
     ''' </summary>
     Private Function SurfaceY(ByVal start() As Double, ByVal x As Double) As Double
-        Return start(1) + crossSection * vertFactor * Abs(x - start(0))
+        Return start(1) + crossSlope * vertFactor * Abs(x - start(0))
     End Function
 
     ''' <summary>

@@ -57,7 +57,7 @@ Module GlobalVars
     Public vertFactor As Double
 
     Public textHeight As Double
-    Public crossSection As Double
+    Public crossSlope As Double
     Public scaleFactor As Double
 
     Public topDim As Double

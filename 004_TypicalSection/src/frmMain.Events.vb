@@ -233,7 +233,7 @@ Partial Public Class frmMain
         'Initialize all global variables to nill, blank, false, etc
 
         pvmt = "Asphalt"
-        crossSection = -0.02
+        crossSlope = -0.02
         vertFactor = 2.0
         wsl = 0
         wcl = 0
@@ -261,7 +261,7 @@ Partial Public Class frmMain
         txtT1.Value = 1.5
         txtA1.Value = 12
         txtS1.Value = 12
-        ' The box holds -2 (percent), matching crossSection = -0.02.
+        ' The box holds -2 (percent), matching crossSlope = -0.02.
         txtCS.Value = -2
         txtVF.Value = 2
 
@@ -587,7 +587,7 @@ Partial Public Class frmMain
         vertFactor = txtVF.Value
         ' The box holds a percentage. For example, -2 becomes -0.02, matching the default in
         ' DisplayUnits.
-        crossSection = txtCS.Value / 100
+        crossSlope = txtCS.Value / 100
 
         ' Store the values entered by the user
         wzo = Abs(txtZOutside.Value)

@@ -10,7 +10,7 @@ Public Class SectionTests
     ''' <summary>The form's defaults as btnApply leaves them in the globals.</summary>
     Private Shared Sub Defaults()
         Host.NewSession()
-        pvmt = "Asphalt" : crossSection = -0.02 : vertFactor = 2
+        pvmt = "Asphalt" : crossSlope = -0.02 : vertFactor = 2
         t4 = 1.5 : t3 = 1.5 : t2 = 1.5 : t1 = 1.5 : a1 = 12 : s1 = 12 : bSafetyEdge = False
         wzo = 12 : zso = 6 : wzm = 12 : zsm = 6
         wls = 10 : wlo = 0 : wli = 12 : wlis = 0 : wlm = 0 : wrm = 0 : wris = 0 : wri = 12 : wro = 0 : wrs = 10
