@@ -198,7 +198,7 @@ Public Class ctlTrafficSigning
         Dim currentRadioButton As RadioButton
         Dim i As Integer
         Dim CSUP As Boolean
-        Dim AISC As Boolean
+        Dim FHWA As Boolean
         Dim list As ArrayList = New ArrayList
 
         currentRadioButton = CType(sender, RadioButton)
@@ -218,7 +218,7 @@ Public Class ctlTrafficSigning
         currentRadioButton.FlatStyle = FlatStyle.Standard
 
         '/* Get the current state of the checkboxes */
-        AISC = chkFHWA.Checked
+        FHWA = chkFHWA.Checked
         CSUP = chkCSUP.Checked
 
         ' This relies on single-digit names: rbn7 gives "7", which Load maps back to the button.
@@ -234,7 +234,7 @@ Public Class ctlTrafficSigning
             If Not regSign Is Nothing Then
                 For i = 0 To UBound(regSign)
                     If regSign(i).name = "" Then Exit For
-                    If (regSign(i).isCSUP And CSUP) Or (Not regSign(i).isCSUP And AISC) Then
+                    If (regSign(i).isCSUP And CSUP) Or (Not regSign(i).isCSUP And FHWA) Then
                         list.Add(regSign(i).name)
                     End If
                 Next i ' '/* Regulatory Sign Count */
@@ -244,7 +244,7 @@ Public Class ctlTrafficSigning
             If Not warnSign Is Nothing Then
                 For i = 0 To UBound(warnSign)
                     If warnSign(i).name = "" Then Exit For
-                    If (warnSign(i).isCSUP And CSUP) Or (Not warnSign(i).isCSUP And AISC) Then
+                    If (warnSign(i).isCSUP And CSUP) Or (Not warnSign(i).isCSUP And FHWA) Then
                         list.Add(warnSign(i).name)
                     End If
                 Next i ' '/* Warning Sign count */
@@ -254,7 +254,7 @@ Public Class ctlTrafficSigning
             If Not mSign Is Nothing Then
                 For i = 0 To UBound(mSign)
                     If mSign(i).name = "" Then Exit For
-                    If (mSign(i).isCSUP And CSUP) Or (Not mSign(i).isCSUP And AISC) Then
+                    If (mSign(i).isCSUP And CSUP) Or (Not mSign(i).isCSUP And FHWA) Then
                         list.Add(mSign(i).name)
                     End If
                 Next i ' '/* M Sign count */
@@ -264,7 +264,7 @@ Public Class ctlTrafficSigning
             If Not dSign Is Nothing Then
                 For i = 0 To UBound(dSign)
                     If dSign(i).name = "" Then Exit For
-                    If (dSign(i).isCSUP And CSUP) Or (Not dSign(i).isCSUP And AISC) Then
+                    If (dSign(i).isCSUP And CSUP) Or (Not dSign(i).isCSUP And FHWA) Then
                         list.Add(dSign(i).name)
                     End If
                 Next i ' '/* D Sign Count */
@@ -275,7 +275,7 @@ Public Class ctlTrafficSigning
             If Not topSign Is Nothing Then
                 For i = 0 To UBound(topSign)
                     If topSign(i).name = "" Then Exit For
-                    If (topSign(i).isCSUP And CSUP) Or (Not topSign(i).isCSUP And AISC) Then
+                    If (topSign(i).isCSUP And CSUP) Or (Not topSign(i).isCSUP And FHWA) Then
                         list.Add(topSign(i).name)
                     End If
                 Next i
@@ -286,7 +286,7 @@ Public Class ctlTrafficSigning
             If Not otherSign Is Nothing Then
                 For i = 0 To UBound(otherSign)
                     If otherSign(i).name = "" Then Exit For
-                    If (otherSign(i).isCSUP And CSUP) Or (Not otherSign(i).isCSUP And AISC) Then
+                    If (otherSign(i).isCSUP And CSUP) Or (Not otherSign(i).isCSUP And FHWA) Then
                         list.Add(otherSign(i).name)
                     End If
                 Next i
