@@ -472,7 +472,7 @@ chkShowCells.CheckedChanged, chkShowAll.CheckedChanged, chkShowPatterns.CheckedC
         Dim idx As Integer  'Index to radio button control
         Dim sArray() As String
         Dim sDelimiter() As Char
-        Dim listIdx As Integer  'Listview item index
+        Dim buttonTop As Integer
         Dim radioText As String
         Dim sqlStr As String
         Dim datDB As OleDb.OleDbDataAdapter
@@ -531,7 +531,7 @@ chkShowCells.CheckedChanged, chkShowAll.CheckedChanged, chkShowPatterns.CheckedC
         idx = 1
         bFound = False
         bAddSpacer = False
-        listIdx = rbn1.Top
+        buttonTop = rbn1.Top
         iDS = myDS.Tables(tableName).Rows.Count
         ' Find the menu items for this tree node.
         For iID = 0 To iDS
@@ -570,7 +570,7 @@ chkShowCells.CheckedChanged, chkShowAll.CheckedChanged, chkShowPatterns.CheckedC
                         btnActive = CType(getControlFromName("rbn" & idx.ToString), RadioButton)
                         btnActive.Text = myName
                         btnActive.Tag = custMenuID
-                        btnActive.Top = listIdx
+                        btnActive.Top = buttonTop
                         btnActive.Visible = True
                         ' The "Common" button is pushed 6 pixels lower to set it apart, unless it
                         ' is the first button.
@@ -579,7 +579,7 @@ chkShowCells.CheckedChanged, chkShowAll.CheckedChanged, chkShowPatterns.CheckedC
                         End If
                         btnActive.Visible = True
                         idx += 1
-                        listIdx += 30
+                        buttonTop += 30
                     End If
                 Catch excp As Exception
                     idx += 1
@@ -587,7 +587,7 @@ chkShowCells.CheckedChanged, chkShowAll.CheckedChanged, chkShowPatterns.CheckedC
             End If
         Next
         pbxStandard.Left = rbn1.Left
-        pbxStandard.Top = listIdx + 6
+        pbxStandard.Top = buttonTop + 6
         ' release resources
         myDS.Dispose()
         datDB.Dispose()
