@@ -204,49 +204,49 @@ Public Class UserSettings
 
         ' The writer replaces any existing file and writes it as UTF-16. Close must run for the
         ' content to be flushed.
-        Dim xDoc As New XmlTextWriter(strValue, Encoding.Unicode)
+        Dim writer As New XmlTextWriter(strValue, Encoding.Unicode)
 
-        xDoc.Formatting = Formatting.Indented
-        xDoc.Indentation = 4
+        writer.Formatting = Formatting.Indented
+        writer.Indentation = 4
 
-        xDoc.WriteStartDocument()
-        xDoc.WriteStartElement("AppConfig")
+        writer.WriteStartDocument()
+        writer.WriteStartElement("AppConfig")
 
         For Each fInfo In Me.GetType().GetFields(BindingFlags.Instance Or BindingFlags.Public)
             ' The keyed add entries come first. Load finds them by XPath, so their order among the
             ' sections does not matter.
             If fInfo.FieldType.Name <> "Collection" Then
-                xDoc.WriteStartElement("add")
-                xDoc.WriteAttributeString("key", fInfo.Name)
+                writer.WriteStartElement("add")
+                writer.WriteAttributeString("key", fInfo.Name)
                 ' ToString needs a non-Nothing value, so every public field must stay initialised.
-                xDoc.WriteAttributeString("value", fInfo.GetValue(Me).ToString)
-                xDoc.WriteEndElement()
+                writer.WriteAttributeString("value", fInfo.GetValue(Me).ToString)
+                writer.WriteEndElement()
             End If
         Next
 
         ' All sign arrays share one TrafficSigningCells element, and loadTrafficSignData looks a
         ' cell up by its name.
-        xDoc.WriteStartElement("TrafficSigningCells")
-        writeTrafficSignData(xDoc, regSign)
-        writeTrafficSignData(xDoc, warnSign)
-        writeTrafficSignData(xDoc, mSign)
-        writeTrafficSignData(xDoc, dSign)
-        writeTrafficSignData(xDoc, topSign)
-        writeTrafficSignData(xDoc, otherSign)
+        writer.WriteStartElement("TrafficSigningCells")
+        writeTrafficSignData(writer, regSign)
+        writeTrafficSignData(writer, warnSign)
+        writeTrafficSignData(writer, mSign)
+        writeTrafficSignData(writer, dSign)
+        writeTrafficSignData(writer, topSign)
+        writeTrafficSignData(writer, otherSign)
 
-        xDoc.WriteEndElement()
+        writer.WriteEndElement()
 
         ''write the group settings
-        writeGroupSettings(xDoc)
+        writeGroupSettings(writer)
 
         ''write the user strings
-        writeUserStrings(xDoc)
+        writeUserStrings(writer)
 
         ''write the build list
-        writeBuildList(xDoc)
+        writeBuildList(writer)
 
-        xDoc.WriteEndElement()
-        xDoc.Close()
+        writer.WriteEndElement()
+        writer.Close()
 
     End Sub
 
