@@ -236,12 +236,12 @@ Partial Friend Class frmMain
     End Sub
 
     Private Sub btnAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbout.Click
-        Dim F As New frmAbout
-        F.topPos = Me.Top + 20
-        F.leftPos = Me.Left + 20
-        F.ShowDialog()
-        F.Dispose()
-        F = Nothing
+        Dim about As New frmAbout
+        about.topPos = Me.Top + 20
+        about.leftPos = Me.Left + 20
+        about.ShowDialog()
+        about.Dispose()
+        about = Nothing
     End Sub
 
 End Class
