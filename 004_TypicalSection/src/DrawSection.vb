@@ -38,13 +38,14 @@ Module DrawSection
 
         Dim msg As CadInputMessage = Nothing
 
-        ' GetInput errors are swallowed and the prompt is retried, so this loop only ends once a
-        ' data point or a reset arrives.
+        ' GetInput errors are swallowed and the prompt is retried while MicroStation runs, so this
+        ' loop only ends once a data point or a reset arrives, or MicroStation is gone.
         While msg Is Nothing
             Try
                 msg = ustnInterface.uStnApp.CadInputQueue.GetInput(MsdCadInputType.msdCadInputTypeDataPoint, _
                     MsdCadInputType.msdCadInputTypeReset)
             Catch
+                If ustnInterface.isCADStillRunning() = False Then Return False
             End Try
         End While
 
