@@ -44,6 +44,7 @@ Public Class ChangeTrackEvents
                 oCell.Rewrite()
                 oCell.Redraw()
             ElseIf featureName <> "" Or featureType <> "" Or featureStyle <> "" Then
+                ustnInterface.GetScales(vScale, vAng)
                 ' The active design file must hold tag set "inciv_ftr" with definitions "Type",
                 ' "Name" and "preference", or the Item lookups fail.
                 bTagSets = ustnInterface.uStnApp.ActiveDesignFile.TagSets
