@@ -38,8 +38,8 @@ Partial Module CreateSection
     End Function
     ''' <summary>
     ''' Mode 5 gives a mixed fraction; other modes give prec decimals, or the default CStr text when
-    ''' prec &lt;= 0. The whole part comes from Floor, so 2.75 gives "2 3/4" and -2.25 gives "-3
-    ''' 3/4".
+    ''' prec &lt;= 0. The whole part keeps the sign, so 2.75 gives "2 3/4", -2.25 gives "-2 1/4" and
+    ''' -0.25 gives "-1/4".
     ''' </summary>
     Private Function formatValue(ByVal val As Double, ByVal mode As Integer, ByVal prec As Integer) As String
         Dim fs As String
@@ -47,8 +47,8 @@ Partial Module CreateSection
         If mode = 5 Then
             Dim float, frac As Double
             Dim numer, denom As Integer
-            float = Math.Floor(val)
-            frac = val - float
+            float = Math.Truncate(val)
+            frac = Math.Abs(val - float)
             ' A whole number returns just the integer, with no "/".
             If frac = 0 Then
                 'return nicely to them
@@ -71,6 +71,8 @@ Partial Module CreateSection
             End While
             If float <> 0 Then
                 retStr = float & " " & numer & "/" & denom
+            ElseIf val < 0 Then
+                retStr = "-" & numer & "/" & denom
             Else
                 retStr = numer & "/" & denom
             End If

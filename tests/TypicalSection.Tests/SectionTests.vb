@@ -192,6 +192,14 @@ Public Class SectionTests
     End Sub
 
     <Fact>
+    Public Sub AMixedFractionReadsAsItsValueWhateverTheSign()
+        Dim t As Type = GetType(CreateSection)
+        Assert.Equal("2 3/4", Host.CallPrivate(Nothing, t, "formatValue", 2.75, 5, 0))
+        Assert.Equal("-2 1/4", Host.CallPrivate(Nothing, t, "formatValue", -2.25, 5, 0))
+        Assert.Equal("-1/4", Host.CallPrivate(Nothing, t, "formatValue", -0.25, 5, 0))
+    End Sub
+
+    <Fact>
     Public Sub AMissingLevelIsReportedThenAdded()
         Environment.SetEnvironmentVariable("USTN_LEVELS", "")
         ustnInterface.uStnApp = New Bentley.Interop.MicroStationDGN.Application
