@@ -193,6 +193,7 @@ Module DrawSection
                 CType(closed, Element).Rewrite()
             End If
             CType(closed, Element).Redraw(MsdDrawingMode.msdDrawingModeNormal)
+            levelName = ""
         Else
             shpEle.Redraw(MsdDrawingMode.msdDrawingModeNormal)
         End If
@@ -596,6 +597,7 @@ Module DrawSection
                 cellEle = Nothing
             End Try
         End If
+        levelName = ""
 
         If cellEle Is Nothing Then
             Exit Sub
@@ -621,7 +623,7 @@ Module DrawSection
         Dim levelString As String
 
         aDgn = ustnInterface.uStnApp.ActiveDesignFile
-        levelMessage = False
+        levelMessage = True
         GlobalVars.levelName = levelName
         ' Levels() throws for an unknown name, which is taken to mean the level is missing.
         Try
@@ -651,5 +653,6 @@ Module DrawSection
         ustnInterface.uStnApp.ActiveSettings.Level = aLvl
         ' -1 makes the active colour follow the level, so elements take the colour of their level.
         ustnInterface.uStnApp.ActiveSettings.Color = -1
+        GlobalVars.levelName = ""
     End Sub
 End Module

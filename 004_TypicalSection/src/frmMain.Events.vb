@@ -821,9 +821,11 @@ Partial Public Class frmMain
             Me.WindowState = FormWindowState.Normal
 
         Catch ex As Exception
-            ' Every exception from drawing lands here. The message depends only on
-            ' levelMessage and levelName as left by the drawing code.
-            If levelMessage Then
+            ' Every exception from drawing lands here. levelName holds the level or cell being
+            ' looked up when it failed, and is empty for any other error.
+            If levelName = "" Then
+                MsgBoxOnTop(ex.Message, MessageBoxButtons.OK, "Typical Section Error", MessageBoxIcon.Exclamation, Nothing)
+            ElseIf levelMessage Then
                 MsgBoxOnTop("Level " & levelName & " is not available; please contact the CAD Manager to attach the missing level library.", MessageBoxButtons.OK, "Typical Section Error", MessageBoxIcon.Exclamation, Nothing)
             Else
                 MsgBoxOnTop("Cell " & levelName & " is not available; please contact the CAD Manager to attach the missing cell library.", MessageBoxButtons.OK, "Typical Section Error", MessageBoxIcon.Exclamation, Nothing)
